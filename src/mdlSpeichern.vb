@@ -1,0 +1,150 @@
+Option Strict Off
+Option Explicit On 
+Module mdlSpeichern
+	
+	Public FileName As String
+	
+	Public Sub Schreiben()
+		Dim iSaveSolarkk As Integer
+		Dim SaveSolarmax As Integer
+		Dim SavePersomax As Integer
+		
+		' An empty room list is saved as one room, so the room loop below always runs at least
+		' once.
+		If CurrentIndex < 0 Then
+			CurrentIndex = 0
+		End If
+		
+		' Capture the counts first because the loops below reuse CurrentIndex, PointIndex and
+		' CircuitIndex as loop variables and leave them changed.
+		SaveSolarmax = CurrentIndex
+		SavePersomax = CircuitIndex
+		iSaveSolarkk = PointIndex
+		
+		FileName = FileName & "ada"
+		
+		DateiNr = FreeFile
+		
+		' Output mode replaces any existing file of this name.
+		FileOpen(DateiNr, FileName, OpenMode.Output)
+		
+		' The write order is the file format, so any reader must read the values in exactly this
+		' sequence.
+		Write(DateiNr, CurrentIndex)
+		
+		Write(DateiNr, LoopIndex)
+		
+		Write(DateiNr, RoomIndex)
+		
+		Write(DateiNr, ExtraIndexX)
+		Write(DateiNr, ExtraIndexY)
+		
+		Write(DateiNr, gdAussen)
+		Write(DateiNr, gdVorl)
+		Write(DateiNr, gdRueckl)
+		Write(DateiNr, FlowDifferential)
+		Write(DateiNr, ScreedThickness)
+		
+		Write(DateiNr, PipeDiameter)
+		Write(DateiNr, PipeTypeIndex)
+		' PipeTypeIndex must be a valid index into PipeTypeNames.
+		Write(DateiNr, PipeTypeNames(PipeTypeIndex))
+		
+		For CurrentIndex = 0 To SaveSolarmax
+			
+			Write(DateiNr, CircuitIndex)
+			
+			Write(DateiNr, PointIndex)
+			
+			Write(DateiNr, AltPointIndex)
+			
+			Write(DateiNr, LayerIndex)
+			Write(DateiNr, RoomNames(CurrentIndex))
+			
+			Write(DateiNr, gRVerw(CurrentIndex))
+			Write(DateiNr, gRFläch(CurrentIndex))
+			
+			Write(DateiNr, gDwert(CurrentIndex))
+			
+			Write(DateiNr, gQraum(CurrentIndex))
+			
+			Write(DateiNr, TotalHeatOutput(CurrentIndex))
+			
+			Write(DateiNr, gQMäan(CurrentIndex))
+			
+			Write(DateiNr, CeilingHeatOutput(CurrentIndex))
+			
+			Write(DateiNr, gQunt(CurrentIndex))
+			
+			Write(DateiNr, gdWand(CurrentIndex))
+
+            Write(DateiNr, IndoorTemperatures(CurrentIndex))
+			
+			Write(DateiNr, gdFbTemp(CurrentIndex))
+			
+            Write(DateiNr, FloorPipeLengths(CurrentIndex))
+			
+			' Index 0 of the circuit tables is written with the room data, and the circuit loop
+			' starts at 1.
+			Write(DateiNr, gSumZetha(CurrentIndex, 0))
+
+            Write(DateiNr, gVolumen(CurrentIndex, 0))
+			
+			Write(DateiNr, ResistanceTable(CurrentIndex, 0))
+			
+			Write(DateiNr, PartialLengthTable(CurrentIndex, 0))
+			
+			Write(DateiNr, ConnectionLengthTable(CurrentIndex, 0))
+
+            Write(DateiNr, FittingLossTable(CurrentIndex, 0))
+            Write(DateiNr, gRaMäan(CurrentIndex))
+
+            Write(DateiNr, SingleResistanceByIndex(CurrentIndex))
+
+            Write(DateiNr, gPMäan(CurrentIndex))
+			
+			Write(DateiNr, gMäanSumZetha(CurrentIndex))
+			
+			Write(DateiNr, gVolMäan(CurrentIndex))
+			
+			Write(DateiNr, gMäanRr(CurrentIndex))
+			
+			Write(DateiNr, gRLgMäan(CurrentIndex))
+			
+			Write(DateiNr, gRlgAnbMäan(CurrentIndex))
+			
+			Write(DateiNr, gRInhMäan(CurrentIndex))
+			
+			For PointIndex = 0 To iSaveSolarkk
+				
+				Write(DateiNr, gMatl(CurrentIndex, PointIndex))
+				
+				Write(DateiNr, PipeStrengths(CurrentIndex, PointIndex))
+				
+			Next PointIndex
+			
+			For CircuitIndex = 1 To SavePersomax
+				
+				Write(DateiNr, gTeilFl(CurrentIndex, CircuitIndex))
+				
+				Write(DateiNr, gSumZetha(CurrentIndex, CircuitIndex))
+				
+				Write(DateiNr, gVolumen(CurrentIndex, CircuitIndex))
+				
+				Write(DateiNr, ResistanceTable(CurrentIndex, CircuitIndex))
+				
+				Write(DateiNr, PartialLengthTable(CurrentIndex, CircuitIndex))
+				
+				Write(DateiNr, ConnectionLengthTable(CurrentIndex, CircuitIndex))
+				
+				Write(DateiNr, FittingLossTable(CurrentIndex, CircuitIndex))
+				
+			Next CircuitIndex
+			
+		Next CurrentIndex
+		
+		FileClose(DateiNr)
+
+	End Sub
+	
+End Module
