@@ -15,10 +15,10 @@ Module AccessControl
     Dateiname = "Kennung"
     Try
       LesenAusw()
-      SplashForm.btnLesen.Visible = True
+      frmFbHzBildDialog.btnLesen.Visible = True
       frmFbHzBildDialog.tmTimer2.Enabled = True
       frmFbHzBildDialog.tmTimer2.Start()
-      SplashForm.Show()
+      frmFbHzBildDialog.Show()
     Catch ex As Exception
       Nutzer()
     End Try

@@ -9,7 +9,7 @@ Module DemoMode
   ''' </summary>
   Public Sub Demolesen()
     Dateiname = "De0Nu5"
-    NZ = Chr$(13) & Chr$(10)
+    NZ = Chr(13) & Chr(10)
     DateiNr = FreeFile()
     Try
       FileOpen(DateiNr, Dateiname, OpenMode.Input)
@@ -34,13 +34,13 @@ Module DemoMode
     ' The first start is unrestricted. From the second, saving is off; from the third, printing is
     ' off and the demo form is shown.
     If De > 1 Then
-      frmFussbodHz.mnuSaveItem.Enabled = False
+      frmFussbodHzDialog.mnuSaveItem.Enabled = False
     End If
     If De > 2 Then
-      frmFussbodHz.mnuDruckenItem.Enabled = False
+      frmFussbodHzDialog.mnuDruckenItem.Enabled = False
     End If
     If De >= 3 Then
-      SplashForm.Show()
+      frmFbHzBildDialog.Show()
       frmDemo.ShowDialog()
     End If
   End Sub

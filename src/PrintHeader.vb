@@ -6,8 +6,8 @@ Module PrintHeader
   ''' that BuildHeader reads.
   ''' </summary>
   Public Sub KopfZeile()
-    NewLine = Chr$(13) & Chr$(10)
-    CarriageReturn = Chr$(13)
+    NewLine = Chr(13) & Chr(10)
+    CarriageReturn = Chr(13)
     PipeTypeNames(1) = "Pe-X-Rohr" : PipeTypeNames(2) = "Cu-Rohr" : PipeTypeNames(3) = "BP/PP-Rohr"
     ReportSubtitle = "zenmerix-p die kleinen Hilfen"
     ReportTitle = "Berechnung der Fussbodenheizung"

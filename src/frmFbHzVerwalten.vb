@@ -112,7 +112,9 @@ Public Class frmFbHzVerwalten
                 FileClose(DateiNr)
             End Try
         End If
-        ' This runs even when the dialog was cancelled or the file failed to load.
+        ' This runs even when the dialog was cancelled or the file failed to load. The data file
+        ' has the report's name with the ending "ada", as Speichern unter writes it.
+        FileName = IO.Path.ChangeExtension(OpenFileDialog1.FileName, "")
         Call Lesen()
         frmFussbodHzDialog.Show()
 

@@ -44,6 +44,10 @@ Public Class frmFussbodHz
             txtdVorlauf.Focus()
             Exit Sub
         End If
+        ' Building insulation gives the D-value when none is entered.
+        If txtDwert.Text = "" Then
+            frmIsolierDialog.ShowDialog()
+        End If
 
         ' The three buttons share GroupBox1, so only one block runs. Disabling the copper or PE-X
         ' button prevents switching between them after confirmation.
@@ -65,7 +69,7 @@ Public Class frmFussbodHz
             PipeTypeNames(3) = "BP/PP-Rohr"
             LayerConductivity(18) = 0.22
             PipeFlowRates(3) = 0.22
-            PipeTypeIndex = 1
+            PipeTypeIndex = 3
             rbtnCuRohr.Enabled = False
         End If
 
@@ -324,8 +328,8 @@ Public Class frmFussbodHz
         If SpareCounterII < 1 Then
             LeerZeich()     '         Leerzeichen erzeugen
             AbstandMäan()   '         Mäander-Abstand
-            TextZeig()      '         TextZeigen
-            Vergleich()
+            mdlAnzeig.TextZeig()      '         TextZeigen
+            mdlAnzeig.Vergleich()
             ErgebZeig()
         Else
             If CircuitIndex > 1 And gSumTlFl = gRgFläch(CurrentIndex) Then
@@ -623,7 +627,9 @@ Public Class frmFussbodHz
             PrintLine(DateiNr, Ergebnis)
             FileClose(DateiNr)
         End If
-        ' This runs whether or not a file name was given above.
+        ' This runs whether or not a file name was given above. The data file takes the report's
+        ' name with the ending "ada".
+        FileName = IO.Path.ChangeExtension(SaveFileDialog1.FileName, "")
         Call Schreiben()
     End Sub
     Private Sub btnZusamstell_Click(ByVal sender As Object, ByVal e As System.EventArgs) _

@@ -217,6 +217,7 @@ Public Class frmWärmeDurchgang
                 LayerThicknessGrid(CurrentIndex, 2) = txtStärke.Text
                 LayerIndex = 2
                 MaterialGrid(CurrentIndex, 2) = "Mörtelbett"
+                MaterialIndex = 2
                 cbBelag.Select(1, 0)
             Case 1
                 cbFussboden.Text = "Kleber                    "

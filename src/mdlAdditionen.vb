@@ -57,9 +57,9 @@ Module mdlAdditionen
 					FBHzg1.PipeHydraulics.Valve10Count = FBHzg1.PipeHydraulics.Valve10Count + FBHzg1.PipeHydraulics.ValveConnectionTable(i, ii, 1)
 				Next ii
 			Else
-				gSumRohr = gSumRohr + FBHzg1.PipeHydraulics.PartialLengthTable(i, ii)
-				gSumAnbdLtg = gSumAnbdLtg + FBHzg1.PipeHydraulics.ConnectionLengthTable(i, ii)
-				gWasserinh = gWasserinh + FBHzg1.PipeHydraulics.FittingLossTable(i, ii)
+				gSumRohr = gSumRohr + FBHzg1.PipeHydraulics.PartialLengthTable(i, 0)
+				gSumAnbdLtg = gSumAnbdLtg + FBHzg1.PipeHydraulics.ConnectionLengthTable(i, 0)
+				gWasserinh = gWasserinh + FBHzg1.PipeHydraulics.FittingLossTable(i, 0)
 			End If
 			
 			If FBHzg1.mdlFBHzBerechnung.gMäanA(i) > 0.1 Then

@@ -133,7 +133,7 @@ Module mdlFBHzBerechnung
   End Sub
   Public Sub WärmeFb()
     Dim Stärke1 As Double
-    gZeile = Chr$(13) & Chr$(10)
+    gZeile = Chr(13) & Chr(10)
     LayerConductivity(0) = 1.2 : LayerConductivity(1) = 1.2 : LayerConductivity(2) = 0.87 : LayerConductivity(3) = 0.98 : LayerConductivity(4) = 1.1 : LayerConductivity(5) = 0.23
     LayerConductivity(6) = 0.15 : LayerConductivity(7) = 0.202 : LayerConductivity(8) = 0.03 : LayerConductivity(9) = 0.035 : LayerConductivity(10) = 0.21 : LayerConductivity(11) = 2.1
     LayerConductivity(12) = 0.35 : LayerConductivity(13) = 0.21 : LayerConductivity(14) = 3.5 : LayerConductivity(15) = 2.3 : LayerConductivity(16) = 390 : LayerConductivity(17) = 0.35

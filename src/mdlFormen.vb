@@ -22,6 +22,11 @@ Module mdlFormen
   ''' </summary>
   Public Sub Main()
     DateiNr = FreeFile()
+    ' Shown first, so that the licence agreement opens above it.
+    frmFbHzBildDialog.Show()
+    AccessControl.Vergleich()
+    Demolesen()
+    Application.Run(frmFbHzBildDialog)
   End Sub
 
 End Module

@@ -147,4 +147,86 @@ Module mdlSpeichern
 
 	End Sub
 	
+	''' <summary>
+	''' The reverse of Schreiben: reads its data file in the same order, with the counts written for
+	''' room 0 as the loop bounds. A missing data file leaves the data as they are.
+	''' </summary>
+	Public Sub Lesen()
+		Dim iSaveSolarkk As Integer
+		Dim SaveSolarmax As Integer
+		Dim SavePersomax As Integer
+		FileName = FileName & "ada"
+		If Not IO.File.Exists(FileName) Then
+			Exit Sub
+		End If
+		DateiNr = FreeFile
+		FileOpen(DateiNr, FileName, OpenMode.Input)
+		Input(DateiNr, CurrentIndex)
+		SaveSolarmax = CurrentIndex
+		Input(DateiNr, LoopIndex)
+		Input(DateiNr, RoomIndex)
+		Input(DateiNr, ExtraIndexX)
+		Input(DateiNr, ExtraIndexY)
+		Input(DateiNr, gdAussen)
+		Input(DateiNr, gdVorl)
+		Input(DateiNr, gdRueckl)
+		Input(DateiNr, FlowDifferential)
+		Input(DateiNr, ScreedThickness)
+		Input(DateiNr, PipeDiameter)
+		Input(DateiNr, PipeTypeIndex)
+		Input(DateiNr, PipeTypeNames(PipeTypeIndex))
+		For CurrentIndex = 0 To SaveSolarmax
+			Input(DateiNr, CircuitIndex)
+			Input(DateiNr, PointIndex)
+			If CurrentIndex = 0 Then
+				SavePersomax = CircuitIndex
+				iSaveSolarkk = PointIndex
+			End If
+			Input(DateiNr, AltPointIndex)
+			Input(DateiNr, LayerIndex)
+			Input(DateiNr, RoomNames(CurrentIndex))
+			Input(DateiNr, gRVerw(CurrentIndex))
+			Input(DateiNr, gRFläch(CurrentIndex))
+			Input(DateiNr, gDwert(CurrentIndex))
+			Input(DateiNr, gQraum(CurrentIndex))
+			Input(DateiNr, TotalHeatOutput(CurrentIndex))
+			Input(DateiNr, gQMäan(CurrentIndex))
+			Input(DateiNr, CeilingHeatOutput(CurrentIndex))
+			Input(DateiNr, gQunt(CurrentIndex))
+			Input(DateiNr, gdWand(CurrentIndex))
+			Input(DateiNr, IndoorTemperatures(CurrentIndex))
+			Input(DateiNr, gdFbTemp(CurrentIndex))
+			Input(DateiNr, FloorPipeLengths(CurrentIndex))
+			Input(DateiNr, gSumZetha(CurrentIndex, 0))
+			Input(DateiNr, gVolumen(CurrentIndex, 0))
+			Input(DateiNr, ResistanceTable(CurrentIndex, 0))
+			Input(DateiNr, PartialLengthTable(CurrentIndex, 0))
+			Input(DateiNr, ConnectionLengthTable(CurrentIndex, 0))
+			Input(DateiNr, FittingLossTable(CurrentIndex, 0))
+			Input(DateiNr, gRaMäan(CurrentIndex))
+			Input(DateiNr, SingleResistanceByIndex(CurrentIndex))
+			Input(DateiNr, gPMäan(CurrentIndex))
+			Input(DateiNr, gMäanSumZetha(CurrentIndex))
+			Input(DateiNr, gVolMäan(CurrentIndex))
+			Input(DateiNr, gMäanRr(CurrentIndex))
+			Input(DateiNr, gRLgMäan(CurrentIndex))
+			Input(DateiNr, gRlgAnbMäan(CurrentIndex))
+			Input(DateiNr, gRInhMäan(CurrentIndex))
+			For PointIndex = 0 To iSaveSolarkk
+				Input(DateiNr, gMatl(CurrentIndex, PointIndex))
+				Input(DateiNr, PipeStrengths(CurrentIndex, PointIndex))
+			Next PointIndex
+			For CircuitIndex = 1 To SavePersomax
+				Input(DateiNr, gTeilFl(CurrentIndex, CircuitIndex))
+				Input(DateiNr, gSumZetha(CurrentIndex, CircuitIndex))
+				Input(DateiNr, gVolumen(CurrentIndex, CircuitIndex))
+				Input(DateiNr, ResistanceTable(CurrentIndex, CircuitIndex))
+				Input(DateiNr, PartialLengthTable(CurrentIndex, CircuitIndex))
+				Input(DateiNr, ConnectionLengthTable(CurrentIndex, CircuitIndex))
+				Input(DateiNr, FittingLossTable(CurrentIndex, CircuitIndex))
+			Next CircuitIndex
+		Next CurrentIndex
+		FileClose(DateiNr)
+	End Sub
+	
 End Module
