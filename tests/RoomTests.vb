@@ -1,0 +1,226 @@
+''' <summary>
+''' A room's way through the calculation window and its dialogs, as the user takes it.
+''' </summary>
+<Collection("Forms")>
+Public Class RoomTests
+    Private ReadOnly Fb As frmFussbodHz = frmFussbodHzDialog
+
+    Public Sub New()
+        Fresh()
+        Fb.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Building data with the flow temperature and the D-value left empty: the flow-temperature
+    ''' dialog is answered 55, the insulation dialog "Mittel".
+    ''' </summary>
+    Private Sub Building()
+        Fb.txtdAussen.Text = "-12" : Fb.txtdVorlauf.Text = "" : Fb.txtdm.Text = "17" : Fb.txtWst.Text = "2"
+        Fb.txtDwert.Text = ""
+        Answer(Sub() Click(Fb, "btnGebäude_Click"),
+               Sub(d)
+                   frmVorlDialog.txtVorlauf.Text = "55"
+                   Click(d, "btnWeiter_Click")
+               End Sub,
+               Sub(d)
+                   frmIsolierDialog.cbIsolierung.SelectedIndex = 2
+                   Click(d, "NextButton_Click")
+               End Sub)
+    End Sub
+
+    ''' <summary>The build-up dialog: screed, two ceiling layers and a tile covering.</summary>
+    Private Sub BuildUp(d As Form)
+        Dim w = frmWärmeDurchgangDialog
+        w.cbFussboden.SelectedIndex = 0 : w.txtStärke.Text = "65" : Click(w, "btnFBAufbau_Click")
+        w.cbDecke.SelectedIndex = 3 : w.txtStärke.Text = "160" : Click(w, "btnDeAddieren_Click")
+        w.cbDecke.SelectedIndex = 1 : w.txtStärke.Text = "30" : Click(w, "btnDeAddieren_Click")
+        Click(w, "btnDeAufbau_Click")
+        w.cbBelag.SelectedIndex = 2 : w.txtStärke.Text = "10" : Click(w, "btnBelagAddieren_Click")
+        Click(w, "btnBelag_Click")
+        Click(w, "btnWärmeWeiter_Click")
+    End Sub
+
+    Private Sub Room(number As String, area As String, demand As String, meander As String, ParamArray dialogs() As Action(Of Form))
+        Fb.txtRaumNr.Text = number : Fb.txtRaumVerwend.Text = "Wohnen" : Fb.txtdInn.Text = "20" : Fb.txtdUnt.Text = "18"
+        Fb.txtRaumFläche.Text = area : Fb.txtRWärmebed.Text = demand : Fb.txtMäanFL.Text = meander
+        Answer(Sub() Click(Fb, "btnFbHz_Click"), dialogs)
+    End Sub
+
+    ''' <summary>Picks an entry of a valve list; its handler runs only on a change.</summary>
+    Private Sub Pick(list As ComboBox, index As Integer)
+        list.SelectedIndex = -1
+        list.SelectedIndex = index
+    End Sub
+
+    Private Sub Hydraulics(ParamArray dialogs() As Action(Of Form))
+        Pick(Fb.cbHeim, 0)
+        Fb.txtAnbindm.Text = "5" : Fb.txtBog.Text = "4"
+        Answer(Sub() Click(Fb, "btnHydraul_Click"), dialogs)
+    End Sub
+
+    Private Sub Split(d As Form)
+        Click(d, "btnJa_Click")
+    End Sub
+
+    Private Sub KeepWhole(d As Form)
+        Click(d, "btnNein_Click")
+    End Sub
+
+    <Fact>
+    Sub SpiralRoomShowsItsResult()
+        Building()
+        Room("1", "12", "900", "0", AddressOf BuildUp)
+        Hydraulics()
+        Assert.Empty(Messages)
+        Assert.Equal(55.0, gdVorl)
+        Assert.Equal(0.55, gDwert(0))
+        Dim report = Fb.txtRichTextBox1.Text
+        Assert.Contains("NR: 1", report)
+        Assert.Contains("Rohrabstand                   mm  200", report)
+        Assert.Contains("RohrReibung Fussboden         mb  36.91", report)
+        Assert.Contains("RohrLänge Fussboden            m  45.20", report)
+        Assert.True(Fb.btnFertig.Visible)
+    End Sub
+
+    <Fact>
+    Sub MeanderRoomGetsItsAreaAndPipe()
+        Building()
+        Room("2", "", "900", "",
+             Sub(d)
+                 frmFlächenBerechDialog.txtLänge.Text = "4" : frmFlächenBerechDialog.txtBreite.Text = "3"
+                 Click(d, "btnFertig_Click")
+             End Sub,
+             Sub(d)
+                 frmMäanFlächDialog.txtLänge.Text = "3" : frmMäanFlächDialog.txtBreite.Text = "1"
+                 Click(d, "btnFertig_Click")
+             End Sub,
+             AddressOf BuildUp,
+             Sub(d)
+                 Pick(frmMäanRohrDialog.cbHeim, 0)
+                 frmMäanRohrDialog.txtAnbindm.Text = "3" : frmMäanRohrDialog.txtBog.Text = "2"
+                 Click(d, "Button1_Click")
+             End Sub)
+        Hydraulics()
+        Assert.Equal(12.0, gRFläch(0))
+        Assert.Equal(3.0, gMäanA(0))
+        Assert.True(gRaMäan(0) >= 100, "meander spacing " & gRaMäan(0))
+        Assert.Contains("Heizfläche Mäander               m² 3.00", Fb.txtRichTextBox1.Text)
+        Assert.Contains("Rohrabstand                   mm  200                 " & Format(gRaMäan(0), "#00"), Fb.txtRichTextBox1.Text)
+    End Sub
+
+    <Fact>
+    Sub RoomOver100MbSplitsIntoTwoParts()
+        Building()
+        Room("3", "20", "1500", "0", AddressOf BuildUp)
+        Hydraulics(AddressOf Split)
+        Assert.True(Fb.txtFläche2.Visible And Fb.btnFlächen.Visible And Fb.Label18.Visible)
+        Assert.DoesNotContain("NR: 3", Fb.txtRichTextBox1.Text)
+        Fb.txtFläche2.Text = "8" : Click(Fb, "btnFlächen_Click")
+        Hydraulics()
+        Fb.txtFläche2.Text = "7.07" : Click(Fb, "btnFlächen_Click")
+        Hydraulics()
+        Dim report = Fb.txtRichTextBox1.Text
+        Assert.Contains("NR: 3", report)
+        Assert.Contains("TeilFächen und Rohrwiderstände:", report)
+        Assert.Contains("Teilfläche                    m²  8.00     7.07", report)
+        Assert.Equal(2, LoopCounts(0))
+    End Sub
+
+    <Fact>
+    Sub RoomOver100MbKeptWholeShowsItsResult()
+        Building()
+        Room("4", "20", "1500", "0", AddressOf BuildUp)
+        Hydraulics(AddressOf KeepWhole)
+        Assert.Contains("RohrReibung Fussboden         mb  135.61", Fb.txtRichTextBox1.Text)
+        Assert.True(Fb.btnFertig.Visible)
+        Assert.False(Fb.btnFlächen.Visible)
+    End Sub
+
+    <Fact>
+    Sub SecondRoomTakesTheSameCeiling()
+        Building()
+        Room("5", "12", "900", "0", AddressOf BuildUp)
+        Hydraulics()
+        Click(Fb, "btnFertig_Click")
+        Click(Fb, "btnDeAufbau_Click")
+        Room("6", "10", "700", "0",
+             Sub(d)
+                 Dim w = frmWärmeDurchgangDialog
+                 Assert.False(w.cbDecke.Visible)
+                 w.cbFussboden.SelectedIndex = 0 : w.txtStärke.Text = "65" : Click(w, "btnFBAufbau_Click")
+                 w.cbBelag.SelectedIndex = 2 : w.txtStärke.Text = "10" : Click(w, "btnBelagAddieren_Click")
+                 Click(w, "btnBelag_Click")
+                 Click(w, "btnWärmeWeiter_Click")
+             End Sub)
+        Hydraulics()
+        Assert.Equal(1, CurrentIndex)
+        Assert.Equal(gSkpaDe(0), gSkpaDe(1))
+        Assert.NotEqual(0.55, gDwert(1))
+        Dim room2 = Fb.txtRichTextBox1.Text.Substring(Fb.txtRichTextBox1.Text.IndexOf("NR: 6"))
+        Assert.Contains("Beton", room2)
+        Assert.Contains("Rohrabstand", room2)
+    End Sub
+
+    <Fact>
+    Sub InputsOutOfRangeAreRefusedWithTheirMessages()
+        Fb.txtdAussen.Text = "-5"
+        Answer(Sub() Click(Fb, "btnGebäude_Click"))
+        Assert.Equal({"Nur Zahlen zwischen -8 und -18 eingeben"}, Messages)
+        Fb.txtdAussen.Text = "-12" : Fb.txtdVorlauf.Text = ""
+        Answer(Sub() Click(Fb, "btnGebäude_Click"),
+               Sub(d)
+                   frmVorlDialog.txtVorlauf.Text = "70"
+                   Click(d, "btnWeiter_Click")
+               End Sub)
+        Assert.Equal({"Nur Zahlen zwischen 45 und 60 eingeben"}, Messages)
+        Assert.Equal(0.0, gdVorl)
+        Building()
+        Fb.txtAnbindm.Text = "30"
+        Room("600", "12", "900", "0")
+        Assert.Equal({"Nur Zahlen zwischen 001 und 555 eingeben"}, Messages)
+        Room("1", "12", "5", "0")
+        Assert.Equal({"Nur Zahlen zwischen 20 und 10000 eingeben"}, Messages)
+        Room("1", "12", "900", "0",
+             Sub(d)
+                 frmWärmeDurchgangDialog.cbFussboden.SelectedIndex = 0
+                 frmWärmeDurchgangDialog.txtStärke.Text = "20"
+                 Answer(Sub() Click(frmWärmeDurchgangDialog, "btnFBAufbau_Click"))
+                 Assert.Equal({"Nur Zahlen zwischen 40 und 100 eingeben"}, Messages)
+                 BuildUp(d)
+             End Sub)
+        Dim report = Fb.txtRichTextBox1.Text
+        Pick(Fb.cbHeim, 0) : Fb.txtAnbindm.Text = "30" : Fb.txtBog.Text = "4"
+        Answer(Sub() Click(Fb, "btnHydraul_Click"))
+        Assert.Equal({"Nur Zahlen zwischen 1 und 20 eingeben"}, Messages)
+        Assert.Equal(report, Fb.txtRichTextBox1.Text)
+    End Sub
+
+    <Fact>
+    Sub BpPpPipeTakesItsOwnEntries()
+        Fb.rbtnBPPPRohr.Checked = True
+        Try
+            Building()
+        Finally
+            Fb.rbtnKstRohr.Checked = True
+        End Try
+        Assert.Equal(3, PipeTypeIndex)
+        Assert.Equal("BP/PP-Rohr", PipeTypeNames(PipeTypeIndex))
+    End Sub
+
+    <Fact>
+    Sub MortarBedTakesItsOwnConductivity()
+        Building()
+        Room("7", "12", "900", "0",
+             Sub(d)
+                 Dim w = frmWärmeDurchgangDialog
+                 w.cbFussboden.SelectedIndex = 0 : w.txtStärke.Text = "65" : Click(w, "btnFBAufbau_Click")
+                 w.cbDecke.SelectedIndex = 0 : w.txtStärke.Text = "30" : Click(w, "btnDeAddieren_Click")
+                 Click(w, "btnDeAufbau_Click")
+                 w.cbBelag.SelectedIndex = 0 : w.txtStärke.Text = "20" : Click(w, "btnBelagAddieren_Click")
+                 Assert.Contains("0.870", w.TextBox1.Text)
+                 Click(w, "btnBelag_Click")
+                 Click(w, "btnWärmeWeiter_Click")
+             End Sub)
+        Assert.Equal(20 / 870, gSkpaBel(0), 6)
+    End Sub
+End Class
