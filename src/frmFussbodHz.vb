@@ -668,11 +668,14 @@ Public Class frmFussbodHz
         Dim chars As Integer
         Dim lines As Integer
         Dim stf As New StringFormat
-        Dim rectPrint As New RectangleF(e.MarginBounds.Left, e.MarginBounds.Top, _
-        e.MarginBounds.Width, e.MarginBounds.Height)
+        ' Mono measures printed text as it draws it only in points; the margins are in hundredths
+        ' of an inch, so they are taken times 0.72.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim rectPrint As New RectangleF(e.MarginBounds.Left * 0.72, e.MarginBounds.Top * 0.72, _
+        e.MarginBounds.Width * 0.72, e.MarginBounds.Height * 0.72)
         ' One line height is taken off so the last measured line is not clipped at the bottom
         ' margin.
-        Dim SizeF As New SizeF(e.MarginBounds.Width, e.MarginBounds.Height - _
+        Dim SizeF As New SizeF(rectPrint.Width, rectPrint.Height - _
         PrintFont.GetHeight(e.Graphics))
         stf.Trimming = StringTrimming.Word
         ' chars receives how many characters fit on this page; the rest goes to the next page.

@@ -32,7 +32,7 @@ Partial Class frmVorl
         '
         'btnWeiter
         '
-        Me.btnWeiter.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnWeiter.Font = New System.Drawing.Font("Courier New", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnWeiter.Location = New System.Drawing.Point(126, 104)
         Me.btnWeiter.Name = "btnWeiter"
         Me.btnWeiter.Size = New System.Drawing.Size(40, 35)

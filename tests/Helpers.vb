@@ -8,13 +8,16 @@ Module Helpers
     ''' <summary>The texts of the message boxes that the last Answer call closed.</summary>
     Public Messages As New List(Of String)
 
-    ''' <summary>
-    ''' Makes a new empty folder the current one and clears the modules' data, as at a start.
-    ''' </summary>
+    ''' <summary>Makes a new empty folder the current one and clears the modules' data.</summary>
     Sub Fresh()
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "fbhz-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         IO.Directory.SetCurrentDirectory(folder)
+        ClearModules()
+    End Sub
+
+    ''' <summary>Sets the modules' data back to what a start finds.</summary>
+    Sub ClearModules()
         For Each m In {GetType(mdlFBHzBerechnung), GetType(PipeHydraulics), GetType(mdlAnzeig), GetType(mdlAdditionen)}
             For Each f In m.GetFields(BindingFlags.Public Or BindingFlags.Static)
                 If f.IsLiteral Or f.IsInitOnly Then Continue For
