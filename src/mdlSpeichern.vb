@@ -16,7 +16,7 @@ Module mdlSpeichern
 		End If
 		
 		' Capture the counts first because the loops below reuse CurrentIndex, PointIndex and
-		' CircuitIndex as loop variables and leave them changed.
+		' CircuitIndex as loop variables; they are set back at the end.
 		SaveSolarmax = CurrentIndex
 		SavePersomax = CircuitIndex
 		iSaveSolarkk = PointIndex
@@ -142,6 +142,7 @@ Module mdlSpeichern
 			Next CircuitIndex
 			
 		Next CurrentIndex
+		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : PointIndex = iSaveSolarkk
 		
 		FileClose(DateiNr)
 
@@ -226,6 +227,7 @@ Module mdlSpeichern
 				Input(DateiNr, FittingLossTable(CurrentIndex, CircuitIndex))
 			Next CircuitIndex
 		Next CurrentIndex
+		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : PointIndex = iSaveSolarkk
 		FileClose(DateiNr)
 	End Sub
 	
