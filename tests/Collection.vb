@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>The forms and modules are shared, so no two tests run at once.</summary>
 <CollectionDefinition("Forms", DisableParallelization:=True)>
 Public Class FormsCollection

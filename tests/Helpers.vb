@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' What the tests share: a scratch working folder, fresh module data, the forms' own handlers, and
 ''' answers for the modal windows that those handlers open.

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The report: summary, save and open of the calculation data, and printing.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The start: the forms and their resources, the licence gate, the start window and the demo counter.
 ''' </summary>
