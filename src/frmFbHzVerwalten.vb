@@ -116,6 +116,9 @@ Public Class frmFbHzVerwalten
         ' has the report's name with the ending "ada", as Speichern unter writes it.
         FileName = IO.Path.ChangeExtension(OpenFileDialog1.FileName, "")
         Call Lesen()
+        ' The next room takes its own build-up, as after Nächster Raum.
+        AltPointIndex = 0
+        ExtraIndexX = 0
         frmFussbodHzDialog.Show()
 
     End Sub

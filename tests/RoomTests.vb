@@ -223,4 +223,27 @@ Public Class RoomTests
              End Sub)
         Assert.Equal(20 / 870, gSkpaBel(0), 6)
     End Sub
+
+    <Fact>
+    Sub RoomAfterOpeningTakesItsOwnCeiling()
+        Building()
+        Room("1", "12", "900", "0", AddressOf BuildUp)
+        Hydraulics()
+        Click(Fb, "btnFertig_Click")
+        Dim report = IO.Path.GetFullPath("bericht.txt")
+        Answer(Sub() Click(Fb, "mnuSaveItem_Click"), Sub(d) Fb.SaveFileDialog1.FileName = report)
+        ClearModules()
+        Dim project = frmFbHzVerwaltenDialog
+        Answer(Sub() Click(project, "mnuOpenItem_Click"), Sub(d) project.OpenFileDialog1.FileName = report)
+        Assert.Equal(1, CurrentIndex)
+        Building()
+        Room("2", "10", "700", "0", AddressOf BuildUp)
+        Hydraulics()
+        Assert.True(Fb.btnFertig.Visible)
+        Click(Fb, "btnFertig_Click")
+        Click(Fb, "btnZusamstell_Click")
+        Assert.Contains("NR: 1", Fb.txtRichTextBox1.Text)
+        Assert.Contains("NR: 2", Fb.txtRichTextBox1.Text)
+        Assert.Contains("Gesamtfläche belegt   m²: 22.00", Fb.txtRichTextBox1.Text)
+    End Sub
 End Class
