@@ -56,7 +56,7 @@ Module Drucken
         Print(DateiNr, SeparatorLong & CarriageReturn)
         Print(DateiNr, TAB(1), "Projekt Nr.: ", TAB(16), Persodat(0), TAB(25), "bearbeitet von: ", TAB(41), Persodat(1), TAB(58), "Datum:", TAB(65), Persodat(2) & CarriageReturn)
         Print(DateiNr, TAB(1), "für: ", TAB(16), Persodat(3), TAB(gd + CustomerFieldWidth), Persodat(4))
-        Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(gd + SiteFieldWidth), Persodat(6), TAB(gd + SiteFieldWidth + PostcodeFieldWidth), Persodat(8), TAB(gd + CustomerFieldWidth + PostcodeFieldWidth + CityFieldWidth), _
+        Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(gd + SiteFieldWidth), Persodat(6), TAB(gd + SiteFieldWidth + PostcodeFieldWidth), Persodat(8), TAB(gd + SiteFieldWidth + PostcodeFieldWidth + CityFieldWidth), _
                                                                                                           Persodat(7))
         Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(9) & CarriageReturn)
         Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(gd + ContractorFieldWidth), Persodat(11), TAB(gd + ContractorFieldWidth + ReferenceFieldWidth), Persodat(13), _

@@ -10,14 +10,13 @@ Partial Public Class FrmMäanFäch
 
     Dim gLänge1, gBreite1 As Double
 	Private Sub btnFertig_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnFertig.Click
-		' Close does not leave the handler, so the checks below still run.
+		' The dialog closes only after the checks below, so a refused entry can be corrected.
 		If FBHzg1.mdlFormen.frmFussbodHzDialog.txtMäanFL.Text <> "" Then
 			gLänge = Val(txtLänge.Text)
 			gBreite = Val(txtBreite.Text)
-			FBHzg1.mdlFormen.frmMäanFlächDialog.Close()
 		End If
-		' Val reads only a leading number with a dot as decimal point, so "2,5" gives 2.
-		If IsNumeric(txtLänge.Text) And txtLänge.Text <> "" And Val(txtLänge.Text) > 0.1 And Val(txtLänge.Text) < 30.1 Then
+		' The range is checked on the value as it is stored, so a decimal comma counts.
+		If IsNumeric(txtLänge.Text) And txtLänge.Text <> "" AndAlso CDbl(txtLänge.Text) > 0.1 AndAlso CDbl(txtLänge.Text) < 30.1 Then
 			gLänge = txtLänge.Text
 		Else
 			MsgBox("Nur Zahlen zwischen 0,1 und 30 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
@@ -25,7 +24,7 @@ Partial Public Class FrmMäanFäch
 			Exit Sub
 		End If
 
-		If IsNumeric(txtBreite.Text) And txtBreite.Text <> "" And Val(txtBreite.Text) > -0.1 And Val(txtBreite.Text) < 30.1 Then
+		If IsNumeric(txtBreite.Text) And txtBreite.Text <> "" AndAlso CDbl(txtBreite.Text) > 0.1 AndAlso CDbl(txtBreite.Text) < 30.1 Then
 			gBreite = txtBreite.Text
 		Else
 			MsgBox("Nur Zahlen zwischen 0,1 und 30 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
@@ -49,7 +48,7 @@ Partial Public Class FrmMäanFäch
 	Private Sub btnBreit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnBreit.Click
 		If FBHzg1.mdlFormen.frmFussbodHzDialog.txtMäanFL.Text <> "" Then
 			gMäanA(CurrentIndex) = FBHzg1.mdlFormen.frmFussbodHzDialog.txtMäanFL.Text
-			If IsNumeric(txtLänge.Text) And txtLänge.Text <> "" And Val(txtLänge.Text) > 0.1 And Val(txtLänge.Text) < 30.1 Then
+			If IsNumeric(txtLänge.Text) And txtLänge.Text <> "" AndAlso CDbl(txtLänge.Text) > 0.1 AndAlso CDbl(txtLänge.Text) < 30.1 Then
 				gLänge = txtLänge.Text
 			Else
 				MsgBox("Nur Zahlen zwischen 0,1 und 30 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")

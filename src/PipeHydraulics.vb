@@ -400,7 +400,7 @@ Module PipeHydraulics
                 mVI = 0.0000003758
             Case 79 To 79.99
                 mRo = 972.3
-                mVI = 0.0000003858
+                mVI = 0.0000003708
             Case 80 To 80.99
                 mRo = 971.6
                 mVI = 0.0000003659
@@ -408,7 +408,7 @@ Module PipeHydraulics
                 mRo = 971.0
                 mVI = 0.000000362
             Case 82 To 82.99
-                mRo = 985.4
+                mRo = 970.4
                 mVI = 0.0000003582
             Case 83 To 83.99
                 mRo = 969.7

@@ -20,7 +20,7 @@ Module PrintHeader
     ' throws.
     n3(0) = 9 - Len(Persodat(0))
     n3(1) = 20 - Len(Persodat(1))
-    n3(2) = 30 - Len(Persodat(3))
+    n3(2) = 30 - Len(Persodat(4))
     n3(3) = 38 - (Len(Persodat(5)) + Len(Persodat(6)))
     n3(4) = 36 - (Len(Persodat(10)) + Len(Persodat(11)))
     n3(5) = 31 - Len(Persodat(6))

@@ -2,8 +2,8 @@ Public Class frmMäanRohr
 
     ''' <summary>
     ''' Validates connection length and bend count, records the chosen valve and fitting sizes for
-    ''' the current loop, then runs Mäander. A failed check exits before the calculation, with focus
-    ''' on the field to correct.
+    ''' the current loop, then runs Mäander. A failed check exits before anything is recorded, with
+    ''' focus on the field to correct.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As Object, _
             ByVal e As System.EventArgs) Handles btnHydrauMäan.Click
@@ -20,9 +20,23 @@ Public Class frmMäanRohr
             Exit Sub
         End If
 
-        ' DiameterIndex holds the entry last picked in either brand list, so both blocks read that
-        ' same column.
+        ' Same pattern as above: accepted range is above 0.9 and below 25.1. Both fields are
+        ' checked before the valve and fitting are counted, so a corrected entry counts them once.
+        If IsNumeric(txtBog.Text) And txtBog.Text <> "" _
+        And Val(txtBog.Text) > 0.9 And Val(txtBog.Text) < 25.1 Then
+            ArcCountSum = txtBog.Text
+
+        Else
+            MsgBox("Nur Zahlen zwischen 1 und 25 eingeben", _
+            MsgBoxStyle.Information, "Eingabeberichtigung")
+            txtBog.Focus()
+            Exit Sub
+        End If
+
+        ' Each block reads the column of its own entry: the valves write columns 0 (DN 15) and
+        ' 1 (DN 10), the fittings columns 2 and 3.
         If txtVent.Text <> "" Then
+            If txtVent.Text = "15" Then DiameterIndex = 0 Else DiameterIndex = 1
             ' 15.75 marks a DN 15 entry and 12.5 a DN 10 entry, as written by the selection
             ' handlers below.
             If DiameterTable(CurrentIndex, DiameterIndex) = 15.75 Then
@@ -37,6 +51,7 @@ Public Class frmMäanRohr
         End If
 
         If txtVerschr.Text <> "" Then
+            If txtVerschr.Text = "15" Then DiameterIndex = 2 Else DiameterIndex = 3
             If DiameterTable(CurrentIndex, DiameterIndex) = 15.75 Then
                 Valve15MeanCount = Valve15MeanCount + 1
                 gAnschl1Mäan(CurrentIndex) = 15
@@ -46,18 +61,6 @@ Public Class frmMäanRohr
                 gAnschl1Mäan(CurrentIndex) = 10
             End If
             Call Zeta()
-        End If
-
-        ' Same pattern as above: accepted range is above 0.9 and below 25.1.
-        If IsNumeric(txtBog.Text) And txtBog.Text <> "" _
-        And Val(txtBog.Text) > 0.9 And Val(txtBog.Text) < 25.1 Then
-            ArcCountSum = txtBog.Text
-
-        Else
-            MsgBox("Nur Zahlen zwischen 1 und 25 eingeben", _
-            MsgBoxStyle.Information, "Eingabeberichtigung")
-            txtBog.Focus()
-            Exit Sub
         End If
         If CircuitIndex > -1 Then txtAnbindm.Focus()
         Call Mäander()

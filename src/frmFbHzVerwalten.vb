@@ -95,10 +95,13 @@ Public Class frmFbHzVerwalten
         DateiNr = FreeFile()
         NewLine = Chr(13) & Chr(10)
         OpenFileDialog1.Filter = "Textdateien(*.txt)|*.txt|Daten(*.dat)|*.dat"
-        OpenFileDialog1.ShowDialog()
+        ' Abbrechen opens nothing and keeps the data as they are.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName <> "" Then
             Try
                 FileOpen(DateiNr, OpenFileDialog1.FileName, OpenMode.Input)
+                ' The opened report replaces the one shown.
+                FloorHeatingText = ""
                 Do While Not EOF(DateiNr)
                     LineOfText = LineInput(DateiNr)
                     ' LineInput drops the line ending, so CR LF is added back.
@@ -108,12 +111,13 @@ Public Class frmFbHzVerwalten
                 frmFussbodHzDialog.txtRichTextBox1.Text = FloorHeatingText
             Catch
                 MsgBox("Fehler beim Öffnenen der Datei")
+                Exit Sub
             Finally
                 FileClose(DateiNr)
             End Try
         End If
-        ' This runs even when the dialog was cancelled or the file failed to load. The data file
-        ' has the report's name with the ending "ada", as Speichern unter writes it.
+        ' The report has been read. The data file has the report's name with the ending "ada", as
+        ' Speichern unter writes it.
         FileName = IO.Path.ChangeExtension(OpenFileDialog1.FileName, "")
         Call Lesen()
         ' The next room takes its own build-up, as after Nächster Raum.

@@ -5,7 +5,7 @@ Public Class frmFlächenBerech
         '-----------------------------------------------------------------------------------------------
         '     '''IsNumeric Funktion, ob Eingabe Numerisch ist (Richtig)
         '-----------------------------------------------------------------------------------------------
-        If IsNumeric(txtLänge.Text) And txtLänge.Text <> "" And Val(txtLänge.Text) > 0.1 And Val(txtLänge.Text) < 30.1 Then
+        If IsNumeric(txtLänge.Text) And txtLänge.Text <> "" AndAlso CDec(txtLänge.Text) > 0.1 AndAlso CDec(txtLänge.Text) < 30.1 Then
             gLänge = CDec(txtLänge.Text)
         Else
             MsgBox("Nur Zahlen zwischen 0,1 und 30 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
@@ -15,7 +15,7 @@ Public Class frmFlächenBerech
         '-----------------------------------------------------------------------------------------------
         '     '''IsNumeric Funktion, ob Eingabe Numerisch ist (Richtig)
         '-----------------------------------------------------------------------------------------------
-        If IsNumeric(txtBreite.Text) And txtBreite.Text <> "" And Val(txtBreite.Text) > 0.1 And Val(txtBreite.Text) < 30.1 Then
+        If IsNumeric(txtBreite.Text) And txtBreite.Text <> "" AndAlso CDec(txtBreite.Text) > 0.1 AndAlso CDec(txtBreite.Text) < 30.1 Then
             gBreite = CDec(txtBreite.Text)
         Else
             MsgBox("Nur Zahlen zwischen 0,1 und 30 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
@@ -33,11 +33,13 @@ Public Class frmFlächenBerech
 
     Private Sub btnFertig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFertig.Click
 
-        ' CSng throws if a box is empty or not numeric, so the last part must be filled in before
-        ' finishing; it is added without the range check.
-        gLänge = CDec(CSng(txtLänge.Text))
-        gBreite = CDec(CSng(txtBreite.Text))
-        Raumberechnung()
+        ' The last part is added without the range check, unless Nächste Fläche has already added
+        ' it and cleared both boxes.
+        If txtLänge.Text <> "" Or txtBreite.Text <> "" Then
+            gLänge = CDec(CSng(txtLänge.Text))
+            gBreite = CDec(CSng(txtBreite.Text))
+            Raumberechnung()
+        End If
         frmFlächenBerechDialog.Close()
         frmFussbodHzDialog.txtRaumFläche.Text = Format(CDbl(gAges), "##0.00#")
         ' Store the total before resetting gAges, so the next room starts from zero.

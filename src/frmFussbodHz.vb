@@ -81,8 +81,9 @@ Public Class frmFussbodHz
             txtdm.Focus()
             Exit Sub
         End If
-        ' The bounds 0.7 and 3.1 admit 0.8 through 3 and decimals in between.
-        If IsNumeric(txtWst.Text) And txtWst.Text <> "" And Val(txtWst.Text) > 0.7 And Val(txtWst.Text) < 3.1 Then
+        ' The bounds 0.7 and 3.1 admit 0.8 through 3 and decimals in between, read as they are
+        ' stored, so a decimal comma counts.
+        If IsNumeric(txtWst.Text) And txtWst.Text <> "" AndAlso CDbl(txtWst.Text) > 0.7 AndAlso CDbl(txtWst.Text) < 3.1 Then
             PipeDiameter = txtWst.Text
         Else
             MsgBox("Nur Zahlen zwischen 0,8 und 3 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
@@ -190,7 +191,7 @@ Public Class frmFussbodHz
             frmFussbodHzDialog.txtDwert.Text = gDwert(CurrentIndex)
         End If
 
-        If IsNumeric(txtDwert.Text) And txtDwert.Text <> "" And Val(txtDwert.Text) > -.1 And Val(txtDwert.Text) < 1.51 Then
+        If IsNumeric(txtDwert.Text) And txtDwert.Text <> "" AndAlso CDbl(txtDwert.Text) > -.1 AndAlso CDbl(txtDwert.Text) < 1.51 Then
             gDwert(CurrentIndex) = txtDwert.Text
         Else
             MsgBox("Nur Zahlen zwischen 0,2 und 1,50 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
@@ -232,7 +233,28 @@ Public Class frmFussbodHz
 
     Private Sub btnHydraul_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles btnHydraul.Click
+        ' Accepted lengths run from 1 to 20 m.
+        If IsNumeric(txtAnbindm.Text) And txtAnbindm.Text <> "" And Val(txtAnbindm.Text) > 0.9 And Val(txtAnbindm.Text) < 20.1 Then
+            gRlgAnbd = txtAnbindm.Text  ' Länge der speisenden Anbindeleitung
+            ConnectionLengthTable(CurrentIndex, CircuitIndex) = gRlgAnbd
+        Else
+            MsgBox("Nur Zahlen zwischen 1 und 20 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
+            txtAnbindm.Focus()
+            Exit Sub
+        End If
+        ' Accepted counts run from 1 to 25 bends. Both fields are checked before the fittings are
+        ' counted, so a corrected entry counts them once.
+        If IsNumeric(txtBog.Text) And txtBog.Text <> "" And Val(txtBog.Text) > 0.9 And Val(txtBog.Text) < 25.1 Then
+            ArcCountSum = txtBog.Text  '    Anzahl Bogen in der speisenden Leitung
+        Else
+            MsgBox("Nur Zahlen zwischen 1 und 25 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
+            txtBog.Focus()
+            Exit Sub
+        End If
+        ' Each block reads the column of its own entry: the valves write columns 0 (DN 15) and 1
+        ' (DN 10), the fittings columns 2 and 3.
         If txtVent.Text <> "" Then
+            If txtVent.Text = "15" Then DiameterIndex = 0 Else DiameterIndex = 1
             ' Exact equality works here because 15.75 and 12.5 are exact binary fractions, and
             ' only the combo handlers write them into DiameterTable.
             If DiameterTable(CurrentIndex, DiameterIndex) = 15.75 Then
@@ -249,6 +271,7 @@ Public Class frmFussbodHz
         End If
 
         If txtVerschr.Text <> "" Then
+            If txtVerschr.Text = "15" Then DiameterIndex = 2 Else DiameterIndex = 3
             If DiameterTable(CurrentIndex, DiameterIndex) = 15.75 Then
                 ValveConnectionTable(CurrentIndex, CircuitIndex, 0) = ValveConnectionTable(CurrentIndex, CircuitIndex, 0) + 1
                 gAnschl1(CurrentIndex, CircuitIndex) = 15
@@ -260,23 +283,6 @@ Public Class frmFussbodHz
             Zeta()
         End If
 
-        ' Accepted lengths run from 1 to 20 m.
-        If IsNumeric(txtAnbindm.Text) And txtAnbindm.Text <> "" And Val(txtAnbindm.Text) > 0.9 And Val(txtAnbindm.Text) < 20.1 Then
-            gRlgAnbd = txtAnbindm.Text  ' Länge der speisenden Anbindeleitung
-            ConnectionLengthTable(CurrentIndex, CircuitIndex) = gRlgAnbd
-        Else
-            MsgBox("Nur Zahlen zwischen 1 und 20 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
-            txtAnbindm.Focus()
-            Exit Sub
-        End If
-        ' Accepted counts run from 1 to 25 bends.
-        If IsNumeric(txtBog.Text) And txtBog.Text <> "" And Val(txtBog.Text) > 0.9 And Val(txtBog.Text) < 25.1 Then
-            ArcCountSum = txtBog.Text  '    Anzahl Bogen in der speisenden Leitung
-        Else
-            MsgBox("Nur Zahlen zwischen 1 und 25 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
-            txtBog.Focus()
-            Exit Sub
-        End If
         txtFläche2.Text = ""
         If CircuitIndex > -1 Then
             txtFläche2.Focus()
@@ -306,7 +312,7 @@ Public Class frmFussbodHz
             ArcCountSum = 0
         End If
         ' This exact comparison can match because btnFlächen_Click copies gRgFläch into gSumTlFl
-        ' from the second partial area on.
+        ' once the partial areas cover it.
         If gSumTlFl = gRgFläch(CurrentIndex) Then
             btnFertig.Visible = True
             btnZusamstell.Visible = True
@@ -425,18 +431,21 @@ Public Class frmFussbodHz
                 txtVent.Text = "15"
                 ValveFactor = 1.7
                 DiameterTable(CurrentIndex, 0) = 15.75
+                DiameterIndex = 0
                 gAnschl(CurrentIndex, CircuitIndex) = 15
             Case 1
                 cbNMG.Text = "Ventil DN 10"
                 txtVent.Text = "10"
                 ValveFactor = 1.3
                 DiameterTable(CurrentIndex, 1) = 12.5
+                DiameterIndex = 1
                 gAnschl(CurrentIndex, CircuitIndex) = 10
             Case 2
                 cbNMG.Text = "Verschraubung DN 15"
                 txtVerschr.Text = "15"
                 ValveFactor = 1.45
                 DiameterTable(CurrentIndex, 2) = 15.75
+                DiameterIndex = 2
                 txtFläche2.Focus()
                 gAnschl1(CurrentIndex, CircuitIndex) = 15
             Case 3
@@ -444,6 +453,7 @@ Public Class frmFussbodHz
                 txtVerschr.Text = "10"
                 ValveFactor = 1.4
                 DiameterTable(CurrentIndex, 3) = 12.5
+                DiameterIndex = 3
                 txtFläche2.Focus()
                 gAnschl1(CurrentIndex, CircuitIndex) = 10
         End Select
@@ -563,11 +573,13 @@ Public Class frmFussbodHz
     Handles btnFlächen.Click
         txtRestFl.Visible = True
         CircuitIndex = CircuitIndex + 1
-        ' Accepted partial areas lie between 0.01 and 31 m².
-        If IsNumeric(txtFläche2.Text) And txtFläche2.Text <> "" And Val(txtFläche2.Text) > 0.01 And Val(txtFläche2.Text) < 31 Then
+        ' Accepted partial areas lie between 0.01 and 31 m². A refused entry keeps its slot for
+        ' the correction.
+        If IsNumeric(txtFläche2.Text) And txtFläche2.Text <> "" AndAlso CDbl(txtFläche2.Text) > 0.01 AndAlso CDbl(txtFläche2.Text) < 31 Then
             gTeilFl(CurrentIndex, CircuitIndex) = txtFläche2.Text
         Else
             MsgBox("Nur Zahlen zwischen 0,1 und 30 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
+            CircuitIndex = CircuitIndex - 1
             txtFläche2.Focus()
             Exit Sub
         End If
@@ -578,12 +590,9 @@ Public Class frmFussbodHz
         ' This is the remaining floor area after the parts entered so far, e.g. 25 m² with parts
         ' 12 and 13 leaves 0.
         i = gRgFläch(CurrentIndex) - gSumTlFl
-        ' From the second part on, gSumTlFl becomes the room area unless the remainder is exactly
-        ' 0.01. The later equality tests rely on that.
-        If CircuitIndex > 1 And i > 0.01 Then
-            gSumTlFl = gRgFläch(CurrentIndex)
-        End If
-        If CircuitIndex > 1 And i < 0.01 Then
+        ' From the second part on, a remainder within 0.01 m² counts as none, so gSumTlFl becomes
+        ' the room area and the equality tests below match.
+        If CircuitIndex > 1 And i > -0.01 And i < 0.01 Then
             gSumTlFl = gRgFläch(CurrentIndex)
         End If
         txtRestFl.Text = Format(i, "#0.00##")
@@ -595,7 +604,10 @@ Public Class frmFussbodHz
             MsgBox("Die Summe der Teilflächen ist grösser" & Chr(13) & Chr(10) _
             & "als die Fussboden-Heizfläche" & Chr(13) & Chr(10) & " Fläche =" & gRgFläch(CurrentIndex) & Chr(13) & Chr(10) & "Eingaben =" & _
              gTeilFl(CurrentIndex, CircuitIndex - 1) & "  " & gTeilFl(CurrentIndex, CircuitIndex), MsgBoxStyle.Information, "Fussbodenheizung")
+            ' The part is taken back, so the next entry replaces it.
+            gSumTlFl = gSumTlFl - gTeilFl(CurrentIndex, CircuitIndex)
             gTeilFl(CurrentIndex, CircuitIndex) = 0
+            CircuitIndex = CircuitIndex - 1
             txtFläche2.Focus()
             Exit Sub
         End If
@@ -619,16 +631,15 @@ Public Class frmFussbodHz
         DateiNr = FreeFile()
         '       Filter festlegen
         SaveFileDialog1.Filter = "Textdateien(*.txt)|*.txt"
-        '       Dialogbox anzeigen
-        SaveFileDialog1.ShowDialog()
+        '       Dialogbox anzeigen; Abbrechen speichert nichts
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If SaveFileDialog1.FileName <> "" Then
             ' OpenMode.Output replaces any existing file of that name.
             FileOpen(DateiNr, SaveFileDialog1.FileName, OpenMode.Output)
             PrintLine(DateiNr, Ergebnis)
             FileClose(DateiNr)
         End If
-        ' This runs whether or not a file name was given above. The data file takes the report's
-        ' name with the ending "ada".
+        ' The data file takes the report's name with the ending "ada".
         FileName = IO.Path.ChangeExtension(SaveFileDialog1.FileName, "")
         Call Schreiben()
     End Sub

@@ -298,8 +298,9 @@ Public Class frmWärmeDurchgang
         btnWärmeWeiter.Visible = True
     End Sub
     Private Sub btnDeAddieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeAddieren.Click
-        ' The lower bound is below zero, so a thickness of 0 passes.
-        If IsNumeric(txtStärke.Text) And txtStärke.Text <> "" And Val(txtStärke.Text) > -0.05 And Val(txtStärke.Text) < 200.1 Then
+        ' The lower bound is below zero, so a thickness of 0 passes. The range is checked on the
+        ' value as it is stored, so a decimal comma counts.
+        If IsNumeric(txtStärke.Text) And txtStärke.Text <> "" AndAlso CDbl(txtStärke.Text) > -0.05 AndAlso CDbl(txtStärke.Text) < 200.1 Then
             LayerThicknessGrid(CurrentIndex, LayerIndex) = txtStärke.Text
         Else
             MsgBox("Nur Zahlen zwischen 0,1 und 200 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
@@ -397,7 +398,7 @@ Public Class frmWärmeDurchgang
     Public Sub Abstand()
         Dim i As Integer
         For i = 0 To PointIndex
-            MaterialPadWidths(CurrentIndex, PointIndex) = 23 - Len(MaterialGrid(CurrentIndex, LayerIndex))
+            MaterialPadWidths(CurrentIndex, i) = 23 - Len(gMatl(CurrentIndex, i))
         Next
     End Sub
 

@@ -82,7 +82,7 @@ Module mdlAnzeig
 	''' <summary>
 	''' The space padding only lines up in a fixed-width font such as Courier New.
 	''' </summary>
-	Public PrintFont As New System.Drawing.Font(" Courier New", 10)
+	Public PrintFont As New System.Drawing.Font("Courier New", 10)
 	
 	''' <summary>
 	''' Writes the project header file. Within this module it is also the only place that sets the
@@ -133,7 +133,7 @@ Module mdlAnzeig
 		' fields. If such a column lies left of the current position, Print moves to it on the
 		' next line.
 		Print(DateiNr, TAB(1), "für: ", TAB(16), Persodat(3), TAB(w + CustomerFieldWidth), Persodat(4))
-		Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(w + SiteFieldWidth), Persodat(6), TAB(w + SiteFieldWidth + PostcodeFieldWidth), Persodat(8), TAB(w + CustomerFieldWidth + PostcodeFieldWidth + CityFieldWidth), Persodat(7))
+		Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(w + SiteFieldWidth), Persodat(6), TAB(w + SiteFieldWidth + PostcodeFieldWidth), Persodat(8), TAB(w + SiteFieldWidth + PostcodeFieldWidth + CityFieldWidth), Persodat(7))
 		Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(9) & CarriageReturn)
 		Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(w + ContractorFieldWidth), Persodat(11), TAB(w + ContractorFieldWidth + ReferenceFieldWidth), Persodat(13), TAB(w + PhoneFieldWidth + ReferenceFieldWidth + ContractorFieldWidth), Persodat(12))
 		Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(14))

@@ -13,7 +13,7 @@ Module mdlFBHzBerechnung
   Public Const WallLossFactor As Double = 0.17
   Public Const SpecificHeatFactor As Double = 0.36
   Public Const AirDensity As Double = 1.2931
-  Private Const e As Double = 2.71821828
+  Private Const e As Double = 2.718281828
 
   Public gZeile As String
   ''' <summary>
@@ -104,19 +104,19 @@ Module mdlFBHzBerechnung
   Public mQAMäan As Double		    'WWaermeabgabe Mäanderrohr, soweit im Raum
 
   ''' <summary>
-  ''' Maps the room temperature to a floor surface temperature in bands. A value outside 5 to 30, or
-  ''' between bands such as 15.15, matches no branch and leaves mdFb as the previous room set it.
+  ''' Maps the room temperature to a floor surface temperature in bands: up to 15.1, up to 22.1, up
+  ''' to 25.1 and above.
   ''' </summary>
   Public Sub FbTemp()
     Dim mdIn As Double
     mdIn = IndoorTemperatures(CurrentIndex)
-    If IndoorTemperatures(CurrentIndex) >= 5 And IndoorTemperatures(CurrentIndex) <= 15.1 Then
+    If IndoorTemperatures(CurrentIndex) <= 15.1 Then
       mdFb = 27
-    ElseIf IndoorTemperatures(CurrentIndex) >= 15.2 And IndoorTemperatures(CurrentIndex) <= 22.1 Then
+    ElseIf IndoorTemperatures(CurrentIndex) <= 22.1 Then
       mdFb = 29
-    ElseIf IndoorTemperatures(CurrentIndex) >= 22.2 And IndoorTemperatures(CurrentIndex) <= 25.1 Then
+    ElseIf IndoorTemperatures(CurrentIndex) <= 25.1 Then
       mdFb = 32
-    ElseIf IndoorTemperatures(CurrentIndex) >= 25.2 And IndoorTemperatures(CurrentIndex) <= 30 Then
+    Else
       mdFb = 33
     End If
   End Sub
@@ -138,12 +138,12 @@ Module mdlFBHzBerechnung
     LayerConductivity(6) = 0.15 : LayerConductivity(7) = 0.202 : LayerConductivity(8) = 0.03 : LayerConductivity(9) = 0.035 : LayerConductivity(10) = 0.21 : LayerConductivity(11) = 2.1
     LayerConductivity(12) = 0.35 : LayerConductivity(13) = 0.21 : LayerConductivity(14) = 3.5 : LayerConductivity(15) = 2.3 : LayerConductivity(16) = 390 : LayerConductivity(17) = 0.35
     LayerConductivity(18) = 0.22 : LayerConductivity(19) = 52
-    ' Each of these three adjustments applies when either its index or its dialog text matches, so
-    ' several can hit the same layer. The grid value is changed in place, so a repeated call
-    ' adjusts it again.
-    If LayerIndex = 1 Or frmWärmeDurchgangDialog.cbFussboden.Text = "Estrich" Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) - (ScreedThickness + 5)
-    If LayerIndex = 0 Or frmWärmeDurchgangDialog.cbFussboden.Text = "Anhydrit-Estrich" Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) - (ScreedThickness + 5)
-    If LayerIndex = 13 Or frmWärmeDurchgangDialog.cbDecke.Text = "Beton" Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) + 5
+    ' Each of these three adjustments applies to its own layer only: Estrich (column 1),
+    ' Anhydrit-Estrich (0) and Beton (13). The grid value is changed in place; each add writes it
+    ' afresh from the dialog first.
+    If LayerIndex = 1 Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) - (ScreedThickness + 5)
+    If LayerIndex = 0 Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) - (ScreedThickness + 5)
+    If LayerIndex = 13 Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) + 5
     ' Thickness comes from LayerIndex but conductivity from MaterialIndex, so both must point at
     ' the same layer. Example: 50 / (1.2 * 1000) = 0.0417.
     Stärke1 = LayerThicknessGrid(CurrentIndex, LayerIndex) / (LayerConductivity(MaterialIndex) * 1000)
@@ -257,10 +257,10 @@ Module mdlFBHzBerechnung
     ' Nenner is zero when FlowDifferential equals mdFb - kad * (mdI - mdU).
     mEta = tz / Nenner
     Naeh = 1
-    ' Newton step on mEta * x - (S3 - 1) / (S3 + 1), with tg as its slope, starting at 1. There is
-    ' no iteration limit; the loop ends only when a step is below 0.005.
+    ' Newton step on mEta * x - (S3 - 1) / (S3 + 1), with tg as its slope, starting at 1. The loop
+    ' ends when a step is below 0.005, or when a zero slope or denominator has made it NaN.
     Do
-      S3 = 2.71821828 ^ (2 * Naeh)
+      S3 = e ^ (2 * Naeh)
       Ta1 = (S3 - 1) / (S3 + 1)
       ta = mEta * Naeh - Ta1
       tg = mEta - 1 + (Ta1 ^ 2)
@@ -268,22 +268,22 @@ Module mdlFBHzBerechnung
       Abw = Math.Abs(Naehr - Naeh)
       Naeh = Naehr
       Abw = Math.Abs(Abw)
-    Loop Until Abw < 0.005
+    Loop Until Abw < 0.005 Or Double.IsNaN(Abw)
     ' PipeLength is 2 * x * 1000 / m_m, with x the last Newton value.
     PipeLength = (2 * Naehr * 1000) / m_m
   End Sub
   Public Sub Umwand()
     Dim StrRa As String
-    StrRa = PipeLength
-    ' Decides on the second and third characters of the number's text, so it assumes three digits
-    ' before the decimal point. 123.4 becomes 100 and 178 becomes 150; exactly 50 in those places
+    ' The text has at least three digits before the decimal point, and the second and third decide.
+    ' 123.4 becomes 100, 178 becomes 150 and 87.3 (087.3) becomes 50; exactly 50 in those places
     ' keeps the value unchanged.
-    If Val(Mid$(PipeLength, 2, 2)) < 50 Then
+    StrRa = Format(PipeLength, "000.####")
+    If Val(Mid$(StrRa, 2, 2)) < 50 Then
       Mid(StrRa, 2, 2) = "00"
       StrRa = Mid$(StrRa, 1, 1) + "00"
-    Else : If Val(Mid$(PipeLength, 2, 2)) > 50 Then
+    Else : If Val(Mid$(StrRa, 2, 2)) > 50 Then
         Mid(StrRa, 2, 2) = "50"
-        StrRa = Val(Mid$(PipeLength, 1, 1)) & "50"
+        StrRa = Val(Mid$(StrRa, 1, 1)) & "50"
       End If
     End If
     PipeLength = CDbl(Val(StrRa))
@@ -301,10 +301,18 @@ Module mdlFBHzBerechnung
     PipeLength = CDbl(Val(StrRa))
   End Sub
   ''' <summary>
-  ''' Needs FbHzberech and Mäander for this room first. It divides by gMäanA and FloorHeatFlux.
+  ''' Needs FbHzberech and Mäander for this room first. It divides by gMäanA, gRaMäan and
+  ''' FloorHeatFlux, the first two set to 0.000001 and 1 for a room without meander.
   ''' </summary>
   Public Sub ergebn()
     Dim RgAFlch As Double
+    'momentan kein division by zero
+    If gRaMäan(CurrentIndex) = 0 Then
+      ' The values 1 and 0.000001 keep the divisions by these entries below finite for this room.
+      gRaMäan(CurrentIndex) = 1
+      gMäanA(CurrentIndex) = 0.000001
+      PipeHydraulics.gRLgMäan(CurrentIndex) = 0
+    End If
     ' A meander area below 0.3 drops the edge output from Mäander.
     If gMäanA(CurrentIndex) < 0.3 Then mQAMäan = 0
     gQMäan(CurrentIndex) = gMäanA(CurrentIndex) * FloorHeatFlux + mQAMäan
@@ -313,7 +321,7 @@ Module mdlFBHzBerechnung
     ' The remaining heated area never exceeds the room area.
     If RgAFlch > gRFläch(CurrentIndex) Then RgAFlch = gRFläch(CurrentIndex)
     ' Half-up rounding to hundredths: 12.346 gives 1235, stored as 12.35.
-    RgAFlch = CInt(RgAFlch * 100 + 0.5)
+    RgAFlch = Int(RgAFlch * 100 + 0.5)
     gHzFläche(CurrentIndex) = Val(CStr(RgAFlch)) / 100
     gRgFläch(CurrentIndex) = gHzFläche(CurrentIndex)
     FloorHeatOutput(CurrentIndex) = gRgFläch(CurrentIndex) * FloorHeatFlux
@@ -333,13 +341,6 @@ Module mdlFBHzBerechnung
     gdRueckl = gdVorl - 8
     PipeHydraulics.PartialLengthTable(CurrentIndex, CircuitIndex) = (gRgFläch(CurrentIndex) / FloorPipeLengths(CurrentIndex)) * 1000
     PipeHydraulics.gRlMäan = (gMäanA(CurrentIndex) / gRaMäan(CurrentIndex)) * 1000
-    'momentan kein division by zero
-    If gRaMäan(CurrentIndex) = 0 Then
-      ' The values 1 and 0.000001 keep later divisions by these entries finite for this room.
-      gRaMäan(CurrentIndex) = 1
-      gMäanA(CurrentIndex) = 0.000001
-      PipeHydraulics.gRLgMäan(CurrentIndex) = 0
-    End If
   End Sub
   ''' <summary>
   ''' The edge-zone width is 2 / (mEta * m_m) and its area is x * (length + 0.64 * (width + x)),
@@ -355,7 +356,7 @@ Module mdlFBHzBerechnung
     mb = CDbl(gBreite)
     xAMäan = 2 / mEta / m_m
     QAMäan = xAMäan * (mLäng + 0.64 * (mb + xAMäan))
-    QAMäan = CInt(QAMäan * 100 + 0.5) / 100
+    QAMäan = Int(QAMäan * 100 + 0.5) / 100
     mQAMäan = QAMäan * FloorHeatFlux
     QMäan = QMäan + mQAMäan
     mQAMäan = Int(mQAMäan * 100 + 0.5) / 100
@@ -372,7 +373,7 @@ Module mdlFBHzBerechnung
     Dim Kad As Double
     Dim KFb As Double
     RH = FlowRateValue * m_m / 2 / 1000
-    S3 = 2.71821828 ^ (2 * RH)
+    S3 = e ^ (2 * RH)
     txTest = (S3 - 1) / (S3 + 1) / RH
     Kad = 1 / (1 + mKFb / mKDe)
     KFb = mKFb / (mKFb + mKDe)

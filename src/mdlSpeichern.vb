@@ -52,9 +52,10 @@ Module mdlSpeichern
 		
 		For CurrentIndex = 0 To SaveSolarmax
 			
-			Write(DateiNr, CircuitIndex)
+			' The counts the loops below write for every room, not the loop variables.
+			Write(DateiNr, SavePersomax)
 			
-			Write(DateiNr, PointIndex)
+			Write(DateiNr, iSaveSolarkk)
 			
 			Write(DateiNr, AltPointIndex)
 			

@@ -38,6 +38,12 @@ Module Helpers
         End Try
     End Sub
 
+    ''' <summary>Answers a file dialog as a user does: types the path and presses Save or Open.</summary>
+    Sub ChooseFile(dialog As Form, path As String)
+        dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+    End Sub
+
     ''' <summary>
     ''' Runs act. Each modal window that it opens is handed in turn to the next of answers; a
     ''' message box is closed and its text kept in Messages.

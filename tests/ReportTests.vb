@@ -53,6 +53,10 @@ Public Class ReportTests
         Schreiben()
         Assert.True(IO.File.Exists("bericht.ada"))
         Assert.Equal({1, 2, 1}, {CurrentIndex, CircuitIndex, PointIndex})
+        ' The second room records the circuit and layer counts that were written for it.
+        Dim fields = IO.File.ReadAllText("bericht.ada").Split(","c).ToList()
+        Dim room2 = fields.IndexOf("""2""")
+        Assert.Equal({"2", "1"}, {fields(room2 - 4), fields(room2 - 3)})
         ClearModules()
         FileName = IO.Path.ChangeExtension("bericht.txt", "")
         Lesen()

@@ -58,6 +58,13 @@ Public Class RoomTests
         Answer(Sub() Click(Fb, "btnHydraul_Click"), dialogs)
     End Sub
 
+    ''' <summary>The meander pipe dialog: a DN 15 valve, 3 m connection and 2 bends.</summary>
+    Private Sub MeanderPipe(d As Form)
+        Pick(frmMäanRohrDialog.cbHeim, 0)
+        frmMäanRohrDialog.txtAnbindm.Text = "3" : frmMäanRohrDialog.txtBog.Text = "2"
+        Click(d, "Button1_Click")
+    End Sub
+
     Private Sub Split(d As Form)
         Click(d, "btnJa_Click")
     End Sub
@@ -79,6 +86,7 @@ Public Class RoomTests
         Assert.Contains("Rohrabstand                   mm  200", report)
         Assert.Contains("RohrReibung Fussboden         mb  36.91", report)
         Assert.Contains("RohrLänge Fussboden            m  45.20", report)
+        Assert.DoesNotContain("NaN", report)
         Assert.True(Fb.btnFertig.Visible)
     End Sub
 
@@ -87,7 +95,9 @@ Public Class RoomTests
         Building()
         Room("2", "", "900", "",
              Sub(d)
+                 ' The last part is added with Nächste Fläche, which clears the boxes.
                  frmFlächenBerechDialog.txtLänge.Text = "4" : frmFlächenBerechDialog.txtBreite.Text = "3"
+                 Click(d, "btnNächsteFl_Click")
                  Click(d, "btnFertig_Click")
              End Sub,
              Sub(d)
@@ -96,10 +106,15 @@ Public Class RoomTests
              End Sub,
              AddressOf BuildUp,
              Sub(d)
-                 Pick(frmMäanRohrDialog.cbHeim, 0)
-                 frmMäanRohrDialog.txtAnbindm.Text = "3" : frmMäanRohrDialog.txtBog.Text = "2"
+                 Pick(frmMäanRohrDialog.cbHeim, 0) : Pick(frmMäanRohrDialog.cbHeim, 3)
+                 frmMäanRohrDialog.txtAnbindm.Text = "3" : frmMäanRohrDialog.txtBog.Text = "30"
+                 Answer(Sub() Click(d, "Button1_Click"))
+                 Assert.Equal({"Nur Zahlen zwischen 1 und 25 eingeben"}, Messages)
+                 frmMäanRohrDialog.txtBog.Text = "2"
                  Click(d, "Button1_Click")
              End Sub)
+        Assert.Equal({1, 1}, {Valve15MeanCount, Valve10MeanCount})
+        Assert.Equal({15, 10}, {gAnschlMäan(0), gAnschl1Mäan(0)})
         Hydraulics()
         Assert.Equal(12.0, gRFläch(0))
         Assert.Equal(3.0, gMäanA(0))
@@ -117,12 +132,12 @@ Public Class RoomTests
         Assert.DoesNotContain("NR: 3", Fb.txtRichTextBox1.Text)
         Fb.txtFläche2.Text = "8" : Click(Fb, "btnFlächen_Click")
         Hydraulics()
-        Fb.txtFläche2.Text = "7.07" : Click(Fb, "btnFlächen_Click")
+        Fb.txtFläche2.Text = "7.06" : Click(Fb, "btnFlächen_Click")
         Hydraulics()
         Dim report = Fb.txtRichTextBox1.Text
         Assert.Contains("NR: 3", report)
         Assert.Contains("TeilFächen und Rohrwiderstände:", report)
-        Assert.Contains("Teilfläche                    m²  8.00     7.07", report)
+        Assert.Contains("Teilfläche                    m²  8.00     7.06", report)
         Assert.Equal(2, LoopCounts(0))
     End Sub
 
@@ -131,7 +146,7 @@ Public Class RoomTests
         Building()
         Room("4", "20", "1500", "0", AddressOf BuildUp)
         Hydraulics(AddressOf KeepWhole)
-        Assert.Contains("RohrReibung Fussboden         mb  135.61", Fb.txtRichTextBox1.Text)
+        Assert.Contains("RohrReibung Fussboden         mb  135.54", Fb.txtRichTextBox1.Text)
         Assert.True(Fb.btnFertig.Visible)
         Assert.False(Fb.btnFlächen.Visible)
     End Sub
@@ -193,6 +208,9 @@ Public Class RoomTests
         Answer(Sub() Click(Fb, "btnHydraul_Click"))
         Assert.Equal({"Nur Zahlen zwischen 1 und 20 eingeben"}, Messages)
         Assert.Equal(report, Fb.txtRichTextBox1.Text)
+        Fb.txtAnbindm.Text = "5"
+        Answer(Sub() Click(Fb, "btnHydraul_Click"))
+        Assert.Equal(1, ValveConnectionTable(0, 0, 0))
     End Sub
 
     <Fact>
@@ -215,6 +233,8 @@ Public Class RoomTests
                  Dim w = frmWärmeDurchgangDialog
                  w.cbFussboden.SelectedIndex = 0 : w.txtStärke.Text = "65" : Click(w, "btnFBAufbau_Click")
                  w.cbDecke.SelectedIndex = 0 : w.txtStärke.Text = "30" : Click(w, "btnDeAddieren_Click")
+                 ' The concrete's own addition stays with the concrete layer.
+                 w.cbDecke.SelectedIndex = 3 : w.txtStärke.Text = "160" : Click(w, "btnDeAddieren_Click")
                  Click(w, "btnDeAufbau_Click")
                  w.cbBelag.SelectedIndex = 0 : w.txtStärke.Text = "20" : Click(w, "btnBelagAddieren_Click")
                  Assert.Contains("0.870", w.TextBox1.Text)
@@ -231,11 +251,14 @@ Public Class RoomTests
         Hydraulics()
         Click(Fb, "btnFertig_Click")
         Dim report = IO.Path.GetFullPath("bericht.txt")
-        Answer(Sub() Click(Fb, "mnuSaveItem_Click"), Sub(d) Fb.SaveFileDialog1.FileName = report)
+        Answer(Sub() Click(Fb, "mnuSaveItem_Click"), Sub(d) ChooseFile(d, report))
         ClearModules()
         Dim project = frmFbHzVerwaltenDialog
-        Answer(Sub() Click(project, "mnuOpenItem_Click"), Sub(d) project.OpenFileDialog1.FileName = report)
+        Answer(Sub() Click(project, "mnuOpenItem_Click"), Sub(d) ChooseFile(d, report))
+        Answer(Sub() Click(project, "mnuOpenItem_Click"), Sub(d) ChooseFile(d, report))
         Assert.Equal(1, CurrentIndex)
+        Dim opened = Fb.txtRichTextBox1.Text
+        Assert.Equal(opened.IndexOf("NR: 1"), opened.LastIndexOf("NR: 1"))
         Building()
         Room("2", "10", "700", "0", AddressOf BuildUp)
         Hydraulics()
@@ -245,5 +268,84 @@ Public Class RoomTests
         Assert.Contains("NR: 1", Fb.txtRichTextBox1.Text)
         Assert.Contains("NR: 2", Fb.txtRichTextBox1.Text)
         Assert.Contains("Gesamtfläche belegt   m²: 22.00", Fb.txtRichTextBox1.Text)
+    End Sub
+
+    <Fact>
+    Sub ValveAndFittingAreCountedInTheirOwnSizes()
+        Building()
+        Room("1", "12", "900", "0", AddressOf BuildUp)
+        Pick(Fb.cbNMG, 1) : Pick(Fb.cbNMG, 2)
+        Fb.txtAnbindm.Text = "5" : Fb.txtBog.Text = "4"
+        Answer(Sub() Click(Fb, "btnHydraul_Click"))
+        Assert.Equal({1, 1}, {ValveConnectionTable(0, 0, 0), ValveConnectionTable(0, 0, 1)})
+        Assert.Equal({10, 15}, {gAnschl(0, 0), gAnschl1(0, 0)})
+    End Sub
+
+    <Fact>
+    Sub MeanderAreaDialogStaysOpenForACorrection()
+        Building()
+        Room("8", "12", "900", "3",
+             Sub(d)
+                 frmMäanFlächDialog.txtLänge.Text = "40" : frmMäanFlächDialog.txtBreite.Text = "1"
+                 Answer(Sub() Click(d, "btnFertig_Click"))
+                 Assert.Equal({"Nur Zahlen zwischen 0,1 und 30 eingeben"}, Messages)
+                 Assert.True(d.Visible)
+                 frmMäanFlächDialog.txtLänge.Text = "3"
+                 Click(d, "btnFertig_Click")
+             End Sub,
+             AddressOf BuildUp, AddressOf MeanderPipe)
+        Assert.Equal(3.0, gMäanA(0))
+    End Sub
+
+    <Fact>
+    Sub SplitPartsMustCoverTheHeatedArea()
+        Building()
+        Room("13", "20", "1500", "0", AddressOf BuildUp)
+        Hydraulics(AddressOf Split)
+        Fb.txtFläche2.Text = "40"
+        Answer(Sub() Click(Fb, "btnFlächen_Click"))
+        Assert.Equal({"Nur Zahlen zwischen 0,1 und 30 eingeben"}, Messages)
+        Fb.txtFläche2.Text = "8" : Click(Fb, "btnFlächen_Click")
+        Hydraulics()
+        Fb.txtFläche2.Text = "9"
+        Answer(Sub() Click(Fb, "btnFlächen_Click"))
+        Assert.Contains("grösser", Messages.Single())
+        Fb.txtFläche2.Text = "5" : Click(Fb, "btnFlächen_Click")
+        Assert.True(Fb.btnFlächen.Visible)
+        Hydraulics()
+        Fb.txtFläche2.Text = "2.06" : Click(Fb, "btnFlächen_Click")
+        Hydraulics()
+        Assert.Contains("Teilfläche                    m²  8.00     5.00     2.06", Fb.txtRichTextBox1.Text)
+        Assert.Equal(3, LoopCounts(0))
+    End Sub
+
+    <Fact>
+    Sub DecimalCommaIsCheckedAsItIsStored()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Fb.txtdAussen.Text = "-12" : Fb.txtdVorlauf.Text = "55" : Fb.txtdm.Text = "17" : Fb.txtWst.Text = "0,8" : Fb.txtDwert.Text = "0,55"
+            Answer(Sub() Click(Fb, "btnGebäude_Click"))
+            Assert.Empty(Messages)
+            Assert.Equal(0.8, PipeDiameter)
+            Room("1", "", "900", "",
+                 Sub(d)
+                     Dim a = frmFlächenBerechDialog
+                     a.txtLänge.Text = "30,5" : a.txtBreite.Text = "1"
+                     Answer(Sub() Click(d, "btnNächsteFl_Click"))
+                     Assert.Equal({"Nur Zahlen zwischen 0,1 und 30 eingeben"}, Messages)
+                     a.txtLänge.Text = "0,5" : a.txtBreite.Text = "24" : Click(d, "btnNächsteFl_Click")
+                     a.txtLänge.Text = "2" : a.txtBreite.Text = "1" : Click(d, "btnFertig_Click")
+                 End Sub,
+                 Sub(d)
+                     frmMäanFlächDialog.txtLänge.Text = "0,5" : frmMäanFlächDialog.txtBreite.Text = "2"
+                     Click(d, "btnFertig_Click")
+                 End Sub,
+                 Sub(d) d.Close(), Sub(d) d.Close())
+            Assert.Equal(14.0, gRFläch(0))
+            Assert.Equal(1.0, gMäanA(0))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 End Class
