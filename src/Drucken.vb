@@ -94,7 +94,7 @@ Module Drucken
         Print(DateiNr, TAB(1), "Spreizung                        " & "°C : ", 8.0 & CarriageReturn)
         ' "#00" rounds to whole degrees with at least two digits. For example, 5.6 prints as "06"
         ' and 35.4 prints as "35".
-        Print(DateiNr, TAB(1), "Mittlere                         " & "°C : ", Format(FlowDifferential, "#00") & CarriageReturn)
+        Print(DateiNr, TAB(1), "Mittlere                         " & "°C : ", Format(MeanWaterTemperature, "#00") & CarriageReturn)
         Print(DateiNr, TAB(1), "Wand                             " & "°C : ", Format(gdWand(CurrentIndex), "#00") & CarriageReturn)
 
         Print(DateiNr, TAB(1), SeparatorShort)
@@ -110,7 +110,7 @@ Module Drucken
 
         Print(DateiNr, TAB(1), "Rohrleitungen: ")
         Print(DateiNr, TAB(1), "Verlegeart                        " & "Spiral           Mäander")
-        Print(DateiNr, TAB(1), "Rohrmaterial / Durchmesser", TAB(36), PipeTypeNames(PipeTypeIndex) & " / " & ScreedThickness & " mm" & CarriageReturn)
+        Print(DateiNr, TAB(1), "Rohrmaterial / Durchmesser", TAB(36), PipeTypeNames(PipeTypeIndex) & " / " & PipeOuterDiameter & " mm" & CarriageReturn)
 
         FileClose(DateiNr)
 
@@ -158,7 +158,7 @@ Module Drucken
                    "Vorlauf                         : " & gdVorl & " °C " & NewLine & _
                    "Rücklauf                        : " & gdRueckl & " °C " & NewLine & _
                    "Spreizung                       : " & 8.0 & " °C " & NewLine & _
-                   "Mittlere                        : " & Format(FlowDifferential, "#00") & " °C " & NewLine & _
+                   "Mittlere                        : " & Format(MeanWaterTemperature, "#00") & " °C " & NewLine & _
                    "Wand                            : " & Format(gdWand(CurrentIndex), "#00") & " °C " & NewLine & _
                    SeparatorShort & NewLine & "Wärmeleistungen:" & NewLine & "Wärmebedarf:                      " & gQraum(CurrentIndex) & " W " & NewLine & _
                    "Wärmeleistung Fussboden Gesamt    " & _
@@ -172,8 +172,8 @@ Module Drucken
                    SeparatorShort & NewLine & _
                    "RohrLeitung:" & NewLine & "Verlegeart                        " & _
                    "Spiral           Mäander" & NewLine & "Rohrmaterial / Durchmesser        " & _
-                   PipeTypeNames(PipeTypeIndex) & " / " & ScreedThickness & NewLine & "Rohrabstand                   mm  " & _
-                   Format(FloorPipeLengths(CurrentIndex), "##00") & _
+                   PipeTypeNames(PipeTypeIndex) & " / " & PipeOuterDiameter & NewLine & "Rohrabstand                   mm  " & _
+                   Format(FloorPipeSpacings(CurrentIndex), "##00") & _
                              Space(ColumnPadWidths(0)) & Format(gRaMäan(CurrentIndex), "#00") & NewLine & _
                    "Rohr-Reibungswiderstant     mb/m  " & _
                                    Format(SingleResistanceByIndex(CurrentIndex), "0.00") & Space(ColumnPadWidths(1)) & _

@@ -75,7 +75,7 @@ Module PipeHydraulics
 
         ' The difference is taken as the inner diameter in mm. It is stored in metres because the
         ' velocity and Reynolds formulas below use metres.
-        Dim dTmp1 As Double = ScreedThickness - 2 * PipeDiameter
+        Dim dTmp1 As Double = PipeOuterDiameter - 2 * PipeWallThickness
         mDi = dTmp1 / 1000
         mRzeta = gRZetha(CurrentIndex)
         mKr(1) = 0.007
@@ -152,7 +152,7 @@ Module PipeHydraulics
         dRlgFb = PartialLengthTable(CurrentIndex, CircuitIndex)
         gRlMäan = gRLgMäan(CurrentIndex)
         ' mDi holds millimetres here, not metres as in RohrWiderstandswert.
-        mDi = ScreedThickness - 2 * PipeDiameter
+        mDi = PipeOuterDiameter - 2 * PipeWallThickness
         LengthLoss = dRlgAnb + dRlgFb
         ' The mean lengths replace the per-circuit sum only when both conditions hold.
         If gMäanA(CurrentIndex) > 0.1 And ExtraIndexY < 2 Then
@@ -190,7 +190,7 @@ Module PipeHydraulics
 
     Public Sub TeilFlächen()
         ' Division is in Double, so a zero divisor yields Infinity or NaN instead of an exception.
-        PartialLengthTable(CurrentIndex, CircuitIndex) = CDbl(gTeilFl(CurrentIndex, CircuitIndex)) / FloorPipeLengths(CurrentIndex) * 1000
+        PartialLengthTable(CurrentIndex, CircuitIndex) = CDbl(gTeilFl(CurrentIndex, CircuitIndex)) / FloorPipeSpacings(CurrentIndex) * 1000
         PartialFlowTable(CurrentIndex, CircuitIndex) = FloorCeilingHeatOutput(CurrentIndex) / DiameterTable(CurrentIndex, DiameterIndex) * gTeilFl(CurrentIndex, CircuitIndex)
         gVolumen(CurrentIndex, CircuitIndex) = PartialFlowTable(CurrentIndex, CircuitIndex) / 9.304 / 1000
     End Sub
@@ -220,7 +220,7 @@ Module PipeHydraulics
     Public Sub WichtWasser()
         ' Ranges end at .99, so a value such as 20.995, anything below 20, or anything above 95.99
         ' matches no case. mRo and mVI then keep their previous values, or 0 initially.
-        Select Case FlowDifferential
+        Select Case MeanWaterTemperature
             Case 20 To 20.99
                 mRo = 998.3
                 mVI = 0.000001007

@@ -54,28 +54,28 @@ Public Class frmFussbodHz
         If rbtnKstRohr.Checked = True Then
             PipeTypeNames(1) = "PE-X-Rohr"
             LayerConductivity(17) = 0.35
-            PipeFlowRates(1) = 0.35
+            PipeConductivities(1) = 0.35
             PipeTypeIndex = 1
             rbtnCuRohr.Enabled = False
         End If
         If rbtnCuRohr.Checked = True Then
             PipeTypeNames(2) = "Kupferrohr"
             LayerConductivity(16) = 390
-            PipeFlowRates(2) = 390
+            PipeConductivities(2) = 390
             PipeTypeIndex = 2
             rbtnKstRohr.Enabled = False
         End If
         If rbtnBPPPRohr.Checked = True Then
             PipeTypeNames(3) = "BP/PP-Rohr"
             LayerConductivity(18) = 0.22
-            PipeFlowRates(3) = 0.22
+            PipeConductivities(3) = 0.22
             PipeTypeIndex = 3
             rbtnCuRohr.Enabled = False
         End If
 
         ' The bounds 7.9 and 28.1 admit 8 through 28 and decimals in between.
         If IsNumeric(txtdm.Text) And txtdm.Text <> "" And Val(txtdm.Text) > 7.9 And Val(txtdm.Text) < 28.1 Then
-            ScreedThickness = txtdm.Text
+            PipeOuterDiameter = txtdm.Text
         Else
             MsgBox("Nur Zahlen zwischen 8 und 28 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
             txtdm.Focus()
@@ -84,7 +84,7 @@ Public Class frmFussbodHz
         ' The bounds 0.7 and 3.1 admit 0.8 through 3 and decimals in between, read as they are
         ' stored, so a decimal comma counts.
         If IsNumeric(txtWst.Text) And txtWst.Text <> "" AndAlso CDbl(txtWst.Text) > 0.7 AndAlso CDbl(txtWst.Text) < 3.1 Then
-            PipeDiameter = txtWst.Text
+            PipeWallThickness = txtWst.Text
         Else
             MsgBox("Nur Zahlen zwischen 0,8 und 3 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
             txtWst.Focus()

@@ -350,9 +350,9 @@ Public Class frmWärmeDurchgang
         If gdVorl = 0 Then
 
             Vorlauf()
-            ' The same value is shown in txtRaFb and kept as the room's pipe length.
-            frmFussbodHzDialog.txtRaFb.Text = FlowRateValue
-            FloorPipeLengths(CurrentIndex) = FlowRateValue
+            ' The same value is shown in txtRaFb and kept as the room's pipe spacing.
+            frmFussbodHzDialog.txtRaFb.Text = GivenPipeSpacing
+            FloorPipeSpacings(CurrentIndex) = GivenPipeSpacing
             ergebn()
         End If
         ' Circuit sizing runs only for an area above 1. The meander step runs only when gMäanA is
@@ -374,26 +374,26 @@ Public Class frmWärmeDurchgang
         Iterat()
 
         ' Rounds half up for display, for example 12.5 shows as 13.
-        frmFussbodHzDialog.txtRaFb.Text = Int(PipeLength + 0.5)
-        ' Uses FloorPipeLengths before it is replaced by PipeLength two lines down. Swapping these
+        frmFussbodHzDialog.txtRaFb.Text = Int(PipeSpacing + 0.5)
+        ' Uses FloorPipeSpacings before it is replaced by PipeSpacing two lines down. Swapping these
         ' lines changes the result.
-        PartialLengthTable(CurrentIndex, CircuitIndex) = gRgFläch(CurrentIndex) / FloorPipeLengths(CurrentIndex) * 1000
+        PartialLengthTable(CurrentIndex, CircuitIndex) = gRgFläch(CurrentIndex) / FloorPipeSpacings(CurrentIndex) * 1000
         Umwand10()
-        FloorPipeLengths(CurrentIndex) = PipeLength
+        FloorPipeSpacings(CurrentIndex) = PipeSpacing
         ' Cleared once copied, so no length is carried into the next call.
-        PipeLength = 0
+        PipeSpacing = 0
     End Sub
     Public Sub MäaSteuerung()
         Dim RLänge As Double
         Mäander()
         Iterat()
-        frmFussbodHzDialog.txtRaMäan.Text = Int(PipeLength + 0.5)
+        frmFussbodHzDialog.txtRaMäan.Text = Int(PipeSpacing + 0.5)
         Umwand10()
-        gRaMäan(CurrentIndex) = PipeLength
+        gRaMäan(CurrentIndex) = PipeSpacing
         ' Area over length times 1000, for example 10 / 100 * 1000 = 100.
         gRLgMäan(CurrentIndex) = gMäanA(CurrentIndex) / gRaMäan(CurrentIndex) * 1000
         RLänge = gRLgMäan(CurrentIndex)
-        PipeLength = 0
+        PipeSpacing = 0
     End Sub
     Public Sub Abstand()
         Dim i As Integer

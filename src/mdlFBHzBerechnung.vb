@@ -49,8 +49,8 @@ Module mdlFBHzBerechnung
   Dim mdU As Double
   Public gdVorl As Double
   Public gdRueckl As Double
-  Public PipeDiameter As Double
-  Public ScreedThickness As Double
+  Public PipeWallThickness As Double
+  Public PipeOuterDiameter As Double
   Dim mb As Double
   Dim mBMäan As Double
   Dim mEta1 As Double
@@ -80,22 +80,22 @@ Module mdlFBHzBerechnung
   Public FloorCeilingHeatOutput(85) As Double
   Public TotalHeatOutput(85) As Double
   Public gQunt(85) As Double    'QGes minus QRa
-  Public PipeFlowRates(4) As Double
+  Public PipeConductivities(4) As Double
   Public PipeTypeNames(4) As String
-  Public FloorPipeLengths(85) As Double
+  Public FloorPipeSpacings(85) As Double
   Public gRaMäan(85) As Double
   Public gBreite As Decimal
   Public gLänge As Decimal
   Public gAges As Double
-  Public PipeLength As Double
+  Public PipeSpacing As Double
   Public FloorResistanceTotal As Double
   Public gTeilFl(85, 5) As Decimal
   Public gHzFläche(85) As Double
   Public TotalHeatingArea(85) As Double   'Heizflaeche inclusive Mäanderflaeche
   Public gSkpa As Double            'Summe kpa zur Ueberpruefung:  1. Gebäudezuordnung 2.Nach Wärmewiderstand
   Public gWärmewiderstand As String 'Summe KPa verlorene Waerme
-  Public FlowDifferential As Double
-  Public FlowRateValue As Double
+  Public MeanWaterTemperature As Double
+  Public GivenPipeSpacing As Double
   Public gBogMäan As Integer
   Public MeanderPitch As Double
   Public gSumTlFl As Double		'Summe der Teilflaechen
@@ -141,8 +141,8 @@ Module mdlFBHzBerechnung
     ' Each of these three adjustments applies to its own layer only: Estrich (column 1),
     ' Anhydrit-Estrich (0) and Beton (13). The grid value is changed in place; each add writes it
     ' afresh from the dialog first.
-    If LayerIndex = 1 Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) - (ScreedThickness + 5)
-    If LayerIndex = 0 Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) - (ScreedThickness + 5)
+    If LayerIndex = 1 Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) - (PipeOuterDiameter + 5)
+    If LayerIndex = 0 Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) - (PipeOuterDiameter + 5)
     If LayerIndex = 13 Then LayerThicknessGrid(CurrentIndex, LayerIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex) + 5
     ' Thickness comes from LayerIndex but conductivity from MaterialIndex, so both must point at
     ' the same layer. Example: 50 / (1.2 * 1000) = 0.0417.
@@ -217,7 +217,7 @@ Module mdlFBHzBerechnung
     FloorHeatFlux = (mWüStr + mWüFbKonv) * (mdFb - mdI)
     ' A zero flow entry for PipeTypeIndex makes mSrohr Infinity. The same mSrohr is added to both
     ' the floor and the ceiling path.
-    mSrohr = PipeDiameter * 2 * Pi / (PipeFlowRates(PipeTypeIndex) * 1000)
+    mSrohr = PipeWallThickness * 2 * Pi / (PipeConductivities(PipeTypeIndex) * 1000)
     Dim kpaAd As Double
     Dim msrohr2 As Double
     aTmp = (1 / Ai) + FloorResistances(CurrentIndex) + gSkpaBel(CurrentIndex) + mSrohr
@@ -227,10 +227,10 @@ Module mdlFBHzBerechnung
     mKDe = 1 / (1 / Ad + gSkpaDe(CurrentIndex) + mSrohr)
     'hier kann auch vereinfachte Gleichung von Functional genommen werden
     KeFb = (mKFb + mKDe) * 202.64
-    KeDe = LayerConductivity(1) * (ScreedThickness - 2 * PipeDiameter)
-    ' ScreedThickness must exceed 2 * PipeDiameter: equal gives Infinity, smaller gives NaN.
+    KeDe = LayerConductivity(1) * (PipeOuterDiameter - 2 * PipeWallThickness)
+    ' PipeOuterDiameter must exceed 2 * PipeWallThickness: equal gives Infinity, smaller gives NaN.
     ' Iterat and Mäander divide by m_m.
-    m_m = System.Math.Sqrt(202.64 * (mKFb + mKDe) / (LayerConductivity(1) * (ScreedThickness - 2 * PipeDiameter)))
+    m_m = System.Math.Sqrt(202.64 * (mKFb + mKDe) / (LayerConductivity(1) * (PipeOuterDiameter - 2 * PipeWallThickness)))
     ' maFb and mKFb keep the unrounded values; only the stored flux is rounded to hundredths.
     FloorHeatFlux = Int(FloorHeatFlux * 100 + 0.5) / 100
   End Sub
@@ -248,13 +248,13 @@ Module mdlFBHzBerechnung
     Dim aFbK As Double
     Dim Nenner As Double
     ' Inverse of Vorlauf, which stores HF + 4 in gdVorl.
-    FlowDifferential = gdVorl - 4
+    MeanWaterTemperature = gdVorl - 4
     KamFb = mKFb / mKDe + 1
     kad = 1 / KamFb
     aFbK = maFb / mKFb
     tz = kad * (mdI - mdU) + aFbK * (mdFb - mdI)
-    Nenner = FlowDifferential - mdFb + kad * (mdI - mdU)
-    ' Nenner is zero when FlowDifferential equals mdFb - kad * (mdI - mdU).
+    Nenner = MeanWaterTemperature - mdFb + kad * (mdI - mdU)
+    ' Nenner is zero when MeanWaterTemperature equals mdFb - kad * (mdI - mdU).
     mEta = tz / Nenner
     Naeh = 1
     ' Newton step on mEta * x - (S3 - 1) / (S3 + 1), with tg as its slope, starting at 1. The loop
@@ -269,15 +269,15 @@ Module mdlFBHzBerechnung
       Naeh = Naehr
       Abw = Math.Abs(Abw)
     Loop Until Abw < 0.005 Or Double.IsNaN(Abw)
-    ' PipeLength is 2 * x * 1000 / m_m, with x the last Newton value.
-    PipeLength = (2 * Naehr * 1000) / m_m
+    ' PipeSpacing is 2 * x * 1000 / m_m, with x the last Newton value.
+    PipeSpacing = (2 * Naehr * 1000) / m_m
   End Sub
   Public Sub Umwand()
     Dim StrRa As String
     ' The text has at least three digits before the decimal point, and the second and third decide.
     ' 123.4 becomes 100, 178 becomes 150 and 87.3 (087.3) becomes 50; exactly 50 in those places
     ' keeps the value unchanged.
-    StrRa = Format(PipeLength, "000.####")
+    StrRa = Format(PipeSpacing, "000.####")
     If Val(Mid$(StrRa, 2, 2)) < 50 Then
       Mid(StrRa, 2, 2) = "00"
       StrRa = Mid$(StrRa, 1, 1) + "00"
@@ -286,7 +286,7 @@ Module mdlFBHzBerechnung
         StrRa = Val(Mid$(StrRa, 1, 1)) & "50"
       End If
     End If
-    PipeLength = CDbl(Val(StrRa))
+    PipeSpacing = CDbl(Val(StrRa))
   End Sub
   Public Sub Umwand10()  'Abrundung Rohrabstand auf volle 10 cm
 
@@ -294,11 +294,11 @@ Module mdlFBHzBerechnung
     Dim Leg As Integer
     ' Rounds to a whole number, then zeroes the last digit: 87.6 gives 88, then 80, so the tens
     ' are cut, not rounded.
-    PipeLength = Int(PipeLength + 0.5)
-    StrRa = PipeLength
+    PipeSpacing = Int(PipeSpacing + 0.5)
+    StrRa = PipeSpacing
     Leg = StrRa.Length
-    If Val(Mid$(PipeLength, Leg, 1)) <> 0 Then Mid(StrRa, Leg, 1) = "0"
-    PipeLength = CDbl(Val(StrRa))
+    If Val(Mid$(PipeSpacing, Leg, 1)) <> 0 Then Mid(StrRa, Leg, 1) = "0"
+    PipeSpacing = CDbl(Val(StrRa))
   End Sub
   ''' <summary>
   ''' Needs FbHzberech and Mäander for this room first. It divides by gMäanA, gRaMäan and
@@ -339,7 +339,7 @@ Module mdlFBHzBerechnung
     TotalHeatingArea(CurrentIndex) = gHzFläche(CurrentIndex) + gMäanA(CurrentIndex)
     ' The return temperature is always the flow temperature minus 8.
     gdRueckl = gdVorl - 8
-    PipeHydraulics.PartialLengthTable(CurrentIndex, CircuitIndex) = (gRgFläch(CurrentIndex) / FloorPipeLengths(CurrentIndex)) * 1000
+    PipeHydraulics.PartialLengthTable(CurrentIndex, CircuitIndex) = (gRgFläch(CurrentIndex) / FloorPipeSpacings(CurrentIndex)) * 1000
     PipeHydraulics.gRlMäan = (gMäanA(CurrentIndex) / gRaMäan(CurrentIndex)) * 1000
   End Sub
   ''' <summary>
@@ -362,7 +362,7 @@ Module mdlFBHzBerechnung
     mQAMäan = Int(mQAMäan * 100 + 0.5) / 100
   End Sub
   ''' <summary>
-  ''' Needs FlowRateValue and the values from FbHzberech. The result is truncated: HF 35.7 gives
+  ''' Needs GivenPipeSpacing and the values from FbHzberech. The result is truncated: HF 35.7 gives
   ''' Int(39.7) = 39, which is also written to the dialog.
   ''' </summary>
   Public Sub Vorlauf()
@@ -372,7 +372,7 @@ Module mdlFBHzBerechnung
     Dim S3 As Double
     Dim Kad As Double
     Dim KFb As Double
-    RH = FlowRateValue * m_m / 2 / 1000
+    RH = GivenPipeSpacing * m_m / 2 / 1000
     S3 = e ^ (2 * RH)
     txTest = (S3 - 1) / (S3 + 1) / RH
     Kad = 1 / (1 + mKFb / mKDe)
@@ -381,7 +381,7 @@ Module mdlFBHzBerechnung
     gdVorl = HF + 4
     gdVorl = Int(gdVorl)
     frmFussbodHzDialog.txtdVorlauf.Text = gdVorl
-    FlowDifferential = HF
+    MeanWaterTemperature = HF
     mEta1 = txTest
   End Sub
 

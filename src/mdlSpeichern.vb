@@ -42,10 +42,10 @@ Module mdlSpeichern
 		Write(DateiNr, gdAussen)
 		Write(DateiNr, gdVorl)
 		Write(DateiNr, gdRueckl)
-		Write(DateiNr, FlowDifferential)
-		Write(DateiNr, ScreedThickness)
+		Write(DateiNr, MeanWaterTemperature)
+		Write(DateiNr, PipeOuterDiameter)
 		
-		Write(DateiNr, PipeDiameter)
+		Write(DateiNr, PipeWallThickness)
 		Write(DateiNr, PipeTypeIndex)
 		' PipeTypeIndex must be a valid index into PipeTypeNames.
 		Write(DateiNr, PipeTypeNames(PipeTypeIndex))
@@ -83,7 +83,7 @@ Module mdlSpeichern
 			
 			Write(DateiNr, gdFbTemp(CurrentIndex))
 			
-            Write(DateiNr, FloorPipeLengths(CurrentIndex))
+            Write(DateiNr, FloorPipeSpacings(CurrentIndex))
 			
 			' Index 0 of the circuit tables is written with the room data, and the circuit loop
 			' starts at 1.
@@ -172,9 +172,9 @@ Module mdlSpeichern
 		Input(DateiNr, gdAussen)
 		Input(DateiNr, gdVorl)
 		Input(DateiNr, gdRueckl)
-		Input(DateiNr, FlowDifferential)
-		Input(DateiNr, ScreedThickness)
-		Input(DateiNr, PipeDiameter)
+		Input(DateiNr, MeanWaterTemperature)
+		Input(DateiNr, PipeOuterDiameter)
+		Input(DateiNr, PipeWallThickness)
 		Input(DateiNr, PipeTypeIndex)
 		Input(DateiNr, PipeTypeNames(PipeTypeIndex))
 		For CurrentIndex = 0 To SaveSolarmax
@@ -198,7 +198,7 @@ Module mdlSpeichern
 			Input(DateiNr, gdWand(CurrentIndex))
 			Input(DateiNr, IndoorTemperatures(CurrentIndex))
 			Input(DateiNr, gdFbTemp(CurrentIndex))
-			Input(DateiNr, FloorPipeLengths(CurrentIndex))
+			Input(DateiNr, FloorPipeSpacings(CurrentIndex))
 			Input(DateiNr, gSumZetha(CurrentIndex, 0))
 			Input(DateiNr, gVolumen(CurrentIndex, 0))
 			Input(DateiNr, ResistanceTable(CurrentIndex, 0))

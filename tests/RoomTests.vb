@@ -327,7 +327,7 @@ Public Class RoomTests
             Fb.txtdAussen.Text = "-12" : Fb.txtdVorlauf.Text = "55" : Fb.txtdm.Text = "17" : Fb.txtWst.Text = "0,8" : Fb.txtDwert.Text = "0,55"
             Answer(Sub() Click(Fb, "btnGebäude_Click"))
             Assert.Empty(Messages)
-            Assert.Equal(0.8, PipeDiameter)
+            Assert.Equal(0.8, PipeWallThickness)
             Room("1", "", "900", "",
                  Sub(d)
                      Dim a = frmFlächenBerechDialog
