@@ -176,7 +176,7 @@ Module Drucken
                    Format(FloorPipeSpacings(CurrentIndex), "##00") & _
                              Space(ColumnPadWidths(0)) & Format(gRaMäan(CurrentIndex), "#00") & NewLine & _
                    "Rohr-Reibungswiderstant     mb/m  " & _
-                                   Format(SingleResistanceByIndex(CurrentIndex), "0.00") & Space(ColumnPadWidths(1)) & _
+                                   Format(ResistancePerMetreByIndex(CurrentIndex), "0.00") & Space(ColumnPadWidths(1)) & _
                                    Format(gPMäan(CurrentIndex), "0.00") & NewLine & _
                    "Rohr-Einzelwiderstände    (zeta)  " & _
                                    Format(gSumZetha(CurrentIndex, CircuitIndex), "##0.0") & Space(ColumnPadWidths(2)) & _
@@ -193,7 +193,7 @@ Module Drucken
                                    Format(ConnectionLengthTable(CurrentIndex, CircuitIndex), "#0.00") & Space(ColumnPadWidths(6)) & _
                                    Format(gRlgAnbMäan(CurrentIndex), "#0.00") & NewLine & _
                    "Wasserinhalt der Rohrleitung   l  " & _
-                                   Format(FittingLossTable(CurrentIndex, CircuitIndex), "##0.00") & Space(ColumnPadWidths(7)) & _
+                                   Format(WaterContentTable(CurrentIndex, CircuitIndex), "##0.00") & Space(ColumnPadWidths(7)) & _
                                    Format(gRInhMäan(CurrentIndex), "##0.00") & NewLine
         ' Each call replaces the cached text for this room only. Other rooms keep their entries.
         mErgeb = TxtRaum & TxtBode & TxtTempZ

@@ -10,20 +10,20 @@ Module PipeHydraulics
     Public gRlgAnbMäan(85) As Double
     Public PartialLengthTable(85, 5) As Double
     Public gRLgMäan(85) As Double
-    Public LengthLossByIndex(85) As Double
+    Public CircuitPipeLengths(85) As Double
     Public PartialPressure(85) As Double
     Public gPMäan(85) As Double
     Public gMäanRr(85) As Double
     Public FittingPartialTable(85, 5) As Double
     Public gRInhMäan(85) As Double
-    Public FittingLossTable(85, 5) As Double
+    Public WaterContentTable(85, 5) As Double
     Public gMäanZV(85) As Double
     Public ResistanceTable(85, 5) As Double
     Public ValveZetaTable(85, 5) As Double
-    Public SingleResistanceByIndex(85) As Double
+    Public ResistancePerMetreByIndex(85) As Double
     Public PartialFlowTable(85, 5) As Double
-    Public Valve15MeanCount As Integer
-    Public Valve10MeanCount As Integer
+    Public Valve15MeanderCount As Integer
+    Public Valve10MeanderCount As Integer
     Public Valve15Count As Integer = 0
     Public Valve10Count As Integer = 0
     Public ValveConnectionTable(85, 5, 2) As Integer
@@ -44,12 +44,12 @@ Module PipeHydraulics
     Public FrictionFactor As Double
     Public gRlgAnbd As Double
     Public gRlMäan As Double
-    Public LengthLoss As Double
-    Public FittingLoss As Double
+    Public CircuitPipeLength As Double
+    Public WaterContent As Double
     Public TotalPipeResistance As Double
     Public MeanResistance As Double
-    Public SingleResistance As Double
-    Public ArcCountSum As Integer
+    Public ResistancePerMetre As Double
+    Public BendCount As Integer
     Public DiameterIndex As Integer
 
     Public Sub Volum()
@@ -111,20 +111,20 @@ Module PipeHydraulics
         MeanResistance = 0
         ' Darcy-Weisbach loss per metre, (λ/d)·ρ·v²/2, divided by 100 to match mRzeta. It needs
         ' mDi in metres as left by RohrWiderstandswert.
-        SingleResistance = FrictionFactor / mDi * mRo * FlowVelocity * FlowVelocity / 200
+        ResistancePerMetre = FrictionFactor / mDi * mRo * FlowVelocity * FlowVelocity / 200
         ' The length part plus the fitting part from RohrWiderstandswert.
-        TotalPipeResistance = SingleResistance * LengthLoss + mRzeta
-        ' LengthLoss is cleared, so RohrLg must run again before the next call.
-        LengthLoss = 0
+        TotalPipeResistance = ResistancePerMetre * CircuitPipeLength + mRzeta
+        ' CircuitPipeLength is cleared, so RohrLg must run again before the next call.
+        CircuitPipeLength = 0
     End Sub
 
 
     Public Sub Zethawerte()
-        ' ArcCountSum keeps growing across calls, and its whole running total is added to ZetaSum
+        ' BendCount keeps growing across calls, and its whole running total is added to ZetaSum
         ' again each time.
-        ArcCountSum += gBogMäan
+        BendCount += gBogMäan
         ' Each bend counts ζ = 0.3.
-        Dim x As Double = ArcCountSum * 0.3
+        Dim x As Double = BendCount * 0.3
         ZetaSum += x
         gSumZetha(CurrentIndex, CircuitIndex) = ZetaSum
         ' A zero total is stored as 0.01 so that it is never exactly zero.
@@ -143,8 +143,8 @@ Module PipeHydraulics
     End Sub
 
     Public Sub RohrLg()
-        LengthLoss = 0
-        FittingLoss = 0
+        CircuitPipeLength = 0
+        WaterContent = 0
         Dim dRlgAnb As Single
         Dim dRlgFb As Single
         dRlgAnb = ConnectionLengthTable(CurrentIndex, CircuitIndex)
@@ -153,14 +153,14 @@ Module PipeHydraulics
         gRlMäan = gRLgMäan(CurrentIndex)
         ' mDi holds millimetres here, not metres as in RohrWiderstandswert.
         mDi = PipeOuterDiameter - 2 * PipeWallThickness
-        LengthLoss = dRlgAnb + dRlgFb
+        CircuitPipeLength = dRlgAnb + dRlgFb
         ' The mean lengths replace the per-circuit sum only when both conditions hold.
         If gMäanA(CurrentIndex) > 0.1 And ExtraIndexY < 2 Then
-            LengthLoss = gRLgMäan(CurrentIndex) + gRlgAnbMäan(CurrentIndex)
+            CircuitPipeLength = gRLgMäan(CurrentIndex) + gRlgAnbMäan(CurrentIndex)
         End If
         ' Cross-section in m² times length, times 1000. Example: 12 mm and 100 m give 0.000113 m²
         ' · 100 · 1000 ≈ 11.3.
-        FittingLoss = (mDi / 1000) ^ 2 * Math.PI / 4 * LengthLoss * 1000
+        WaterContent = (mDi / 1000) ^ 2 * Math.PI / 4 * CircuitPipeLength * 1000
     End Sub
 
     Public Sub Zeta()
@@ -199,9 +199,9 @@ Module PipeHydraulics
         ' 15.75 and 12.5 are exact in binary, so equality holds for values set from these
         ' literals. Any other diameter is counted nowhere.
         If DiameterTable(CurrentIndex, DiameterIndex) = 15.75 Then
-            Valve15MeanCount += 1
+            Valve15MeanderCount += 1
         ElseIf DiameterTable(CurrentIndex, DiameterIndex) = 12.5 Then
-            Valve10MeanCount += 1
+            Valve10MeanderCount += 1
         End If
     End Sub
 

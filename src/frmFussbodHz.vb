@@ -245,7 +245,7 @@ Public Class frmFussbodHz
         ' Accepted counts run from 1 to 25 bends. Both fields are checked before the fittings are
         ' counted, so a corrected entry counts them once.
         If IsNumeric(txtBog.Text) And txtBog.Text <> "" And Val(txtBog.Text) > 0.9 And Val(txtBog.Text) < 25.1 Then
-            ArcCountSum = txtBog.Text  '    Anzahl Bogen in der speisenden Leitung
+            BendCount = txtBog.Text  '    Anzahl Bogen in der speisenden Leitung
         Else
             MsgBox("Nur Zahlen zwischen 1 und 25 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
             txtBog.Focus()
@@ -297,19 +297,19 @@ Public Class frmFussbodHz
             Call Volum()
             gVolumen(CurrentIndex, CircuitIndex) = gVolum
             Call RohrLg()
-            LengthLossByIndex(CurrentIndex) = LengthLoss
-            FittingLossTable(CurrentIndex, CircuitIndex) = FittingLoss
+            CircuitPipeLengths(CurrentIndex) = CircuitPipeLength
+            WaterContentTable(CurrentIndex, CircuitIndex) = WaterContent
             Call Zethawerte()
             Call WichtWasser()
             Call RohrWiderstandswert()
             Call RohrWiderstand()
-            SingleResistanceByIndex(CurrentIndex) = SingleResistance
+            ResistancePerMetreByIndex(CurrentIndex) = ResistancePerMetre
             ResistanceTable(CurrentIndex, CircuitIndex) = TotalPipeResistance
             gVolumen(CurrentIndex, CircuitIndex) = gVolumen(CurrentIndex, CircuitIndex) * 1000
-            ' Both sums start from zero for the next circuit. ArcCountSum is read again from
+            ' Both sums start from zero for the next circuit. BendCount is read again from
             ' txtBog on the next click.
             ZetaSum = 0
-            ArcCountSum = 0
+            BendCount = 0
         End If
         ' This exact comparison can match because btnFlächen_Click copies gRgFläch into gSumTlFl
         ' once the partial areas cover it.

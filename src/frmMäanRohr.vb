@@ -24,7 +24,7 @@ Public Class frmMäanRohr
         ' checked before the valve and fitting are counted, so a corrected entry counts them once.
         If IsNumeric(txtBog.Text) And txtBog.Text <> "" _
         And Val(txtBog.Text) > 0.9 And Val(txtBog.Text) < 25.1 Then
-            ArcCountSum = txtBog.Text
+            BendCount = txtBog.Text
 
         Else
             MsgBox("Nur Zahlen zwischen 1 und 25 eingeben", _
@@ -40,11 +40,11 @@ Public Class frmMäanRohr
             ' 15.75 marks a DN 15 entry and 12.5 a DN 10 entry, as written by the selection
             ' handlers below.
             If DiameterTable(CurrentIndex, DiameterIndex) = 15.75 Then
-                Valve15MeanCount = Valve15MeanCount + 1
+                Valve15MeanderCount = Valve15MeanderCount + 1
                 gAnschlMäan(CurrentIndex) = 15
             End If
             If DiameterTable(CurrentIndex, DiameterIndex) = 12.5 Then
-                Valve10MeanCount = Valve10MeanCount + 1
+                Valve10MeanderCount = Valve10MeanderCount + 1
                 gAnschlMäan(CurrentIndex) = 10
             End If
             Call Zeta()
@@ -53,11 +53,11 @@ Public Class frmMäanRohr
         If txtVerschr.Text <> "" Then
             If txtVerschr.Text = "15" Then DiameterIndex = 2 Else DiameterIndex = 3
             If DiameterTable(CurrentIndex, DiameterIndex) = 15.75 Then
-                Valve15MeanCount = Valve15MeanCount + 1
+                Valve15MeanderCount = Valve15MeanderCount + 1
                 gAnschl1Mäan(CurrentIndex) = 15
             End If
             If DiameterTable(CurrentIndex, DiameterIndex) = 12.5 Then
-                Valve10MeanCount = Valve10MeanCount + 1
+                Valve10MeanderCount = Valve10MeanderCount + 1
                 gAnschl1Mäan(CurrentIndex) = 10
             End If
             Call Zeta()
@@ -183,9 +183,9 @@ Public Class frmMäanRohr
         Call WichtWasser()
         Call RohrWiderstandswert()
         Call RohrWiderstand()
-        gPMäan(CurrentIndex) = SingleResistance
+        gPMäan(CurrentIndex) = ResistancePerMetre
         gMäanRr(CurrentIndex) = TotalPipeResistance
-        gRInhMäan(CurrentIndex) = FittingLoss
+        gRInhMäan(CurrentIndex) = WaterContent
         gRlgAnbMäan(CurrentIndex) = gRlgAnbd
         ' Scaled back up after the calculations ran, e.g. 0.1 is stored as 100.
         gVolMäan(CurrentIndex) = gVolMäan(CurrentIndex) * 1000

@@ -51,7 +51,7 @@ Module mdlAdditionen
 			If CDbl(FBHzg1.mdlFBHzBerechnung.gTeilFl(i, 1)) > 0.1 Then
 				For ii = 1 To CurrentLoopCount
 					gSumRohr1 = gSumRohr1 + FBHzg1.PipeHydraulics.PartialLengthTable(i, ii)
-					gWasserinh1 = gWasserinh1 + FBHzg1.PipeHydraulics.FittingLossTable(i, ii)
+					gWasserinh1 = gWasserinh1 + FBHzg1.PipeHydraulics.WaterContentTable(i, ii)
 					gSumAnbdLtg1 = gSumAnbdLtg1 + FBHzg1.PipeHydraulics.ConnectionLengthTable(i, ii)
 					FBHzg1.PipeHydraulics.Valve15Count = FBHzg1.PipeHydraulics.Valve15Count + FBHzg1.PipeHydraulics.ValveConnectionTable(i, ii, 0)
 					FBHzg1.PipeHydraulics.Valve10Count = FBHzg1.PipeHydraulics.Valve10Count + FBHzg1.PipeHydraulics.ValveConnectionTable(i, ii, 1)
@@ -59,7 +59,7 @@ Module mdlAdditionen
 			Else
 				gSumRohr = gSumRohr + FBHzg1.PipeHydraulics.PartialLengthTable(i, 0)
 				gSumAnbdLtg = gSumAnbdLtg + FBHzg1.PipeHydraulics.ConnectionLengthTable(i, 0)
-				gWasserinh = gWasserinh + FBHzg1.PipeHydraulics.FittingLossTable(i, 0)
+				gWasserinh = gWasserinh + FBHzg1.PipeHydraulics.WaterContentTable(i, 0)
 			End If
 			
 			If FBHzg1.mdlFBHzBerechnung.gMäanA(i) > 0.1 Then
@@ -76,7 +76,7 @@ Module mdlAdditionen
 		' single circuits.
 		gSumRohr = gSumRohr + gSumRohr1 + gSumRohrMäan + gSumAnbdLtg + gSumAnbdLtg1 + gSumAnbLMäan
 		gWasserinh = gWasserinh + gWasserinh1 + gWassInhMäam
-		FBHzg1.PipeHydraulics.Valve15Count = FBHzg1.PipeHydraulics.Valve15Count + FBHzg1.PipeHydraulics.Valve15MeanCount
-		FBHzg1.PipeHydraulics.Valve10Count = FBHzg1.PipeHydraulics.Valve10Count + FBHzg1.PipeHydraulics.Valve10MeanCount
+		FBHzg1.PipeHydraulics.Valve15Count = FBHzg1.PipeHydraulics.Valve15Count + FBHzg1.PipeHydraulics.Valve15MeanderCount
+		FBHzg1.PipeHydraulics.Valve10Count = FBHzg1.PipeHydraulics.Valve10Count + FBHzg1.PipeHydraulics.Valve10MeanderCount
 	End Sub
 End Module

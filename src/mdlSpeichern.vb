@@ -97,10 +97,10 @@ Module mdlSpeichern
 			
 			Write(DateiNr, ConnectionLengthTable(CurrentIndex, 0))
 
-            Write(DateiNr, FittingLossTable(CurrentIndex, 0))
+            Write(DateiNr, WaterContentTable(CurrentIndex, 0))
             Write(DateiNr, gRaMäan(CurrentIndex))
 
-            Write(DateiNr, SingleResistanceByIndex(CurrentIndex))
+            Write(DateiNr, ResistancePerMetreByIndex(CurrentIndex))
 
             Write(DateiNr, gPMäan(CurrentIndex))
 			
@@ -138,7 +138,7 @@ Module mdlSpeichern
 				
 				Write(DateiNr, ConnectionLengthTable(CurrentIndex, CircuitIndex))
 				
-				Write(DateiNr, FittingLossTable(CurrentIndex, CircuitIndex))
+				Write(DateiNr, WaterContentTable(CurrentIndex, CircuitIndex))
 				
 			Next CircuitIndex
 			
@@ -204,9 +204,9 @@ Module mdlSpeichern
 			Input(DateiNr, ResistanceTable(CurrentIndex, 0))
 			Input(DateiNr, PartialLengthTable(CurrentIndex, 0))
 			Input(DateiNr, ConnectionLengthTable(CurrentIndex, 0))
-			Input(DateiNr, FittingLossTable(CurrentIndex, 0))
+			Input(DateiNr, WaterContentTable(CurrentIndex, 0))
 			Input(DateiNr, gRaMäan(CurrentIndex))
-			Input(DateiNr, SingleResistanceByIndex(CurrentIndex))
+			Input(DateiNr, ResistancePerMetreByIndex(CurrentIndex))
 			Input(DateiNr, gPMäan(CurrentIndex))
 			Input(DateiNr, gMäanSumZetha(CurrentIndex))
 			Input(DateiNr, gVolMäan(CurrentIndex))
@@ -225,7 +225,7 @@ Module mdlSpeichern
 				Input(DateiNr, ResistanceTable(CurrentIndex, CircuitIndex))
 				Input(DateiNr, PartialLengthTable(CurrentIndex, CircuitIndex))
 				Input(DateiNr, ConnectionLengthTable(CurrentIndex, CircuitIndex))
-				Input(DateiNr, FittingLossTable(CurrentIndex, CircuitIndex))
+				Input(DateiNr, WaterContentTable(CurrentIndex, CircuitIndex))
 			Next CircuitIndex
 		Next CurrentIndex
 		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : PointIndex = iSaveSolarkk

@@ -14,7 +14,7 @@ Public Class ReportTests
         For i = 0 To 1
             RoomNames(i) = CStr(i + 1) : gRVerw(i) = "Wohnen" : gRFläch(i) = 10 + 5 * i
             mdlFBHzBerechnung.TotalHeatingArea(i) = 8 + 4 * i
-            PartialLengthTable(i, 0) = 50 + 10 * i : ConnectionLengthTable(i, 0) = 5 : FittingLossTable(i, 0) = 6
+            PartialLengthTable(i, 0) = 50 + 10 * i : ConnectionLengthTable(i, 0) = 5 : WaterContentTable(i, 0) = 6
             ValveConnectionTable(i, 0, 0) = 1
         Next
         CurrentIndex = 1

@@ -113,7 +113,7 @@ Public Class RoomTests
                  frmMäanRohrDialog.txtBog.Text = "2"
                  Click(d, "Button1_Click")
              End Sub)
-        Assert.Equal({1, 1}, {Valve15MeanCount, Valve10MeanCount})
+        Assert.Equal({1, 1}, {Valve15MeanderCount, Valve10MeanderCount})
         Assert.Equal({15, 10}, {gAnschlMäan(0), gAnschl1Mäan(0)})
         Hydraulics()
         Assert.Equal(12.0, gRFläch(0))
