@@ -77,10 +77,10 @@ Module Drucken
 
         ' The left column shows ceiling layers 1 to 4 and the right column shows floor layers 0,
         ' 6, 7 and 5, paired row by row. An empty format string gives the general number format.
-        Print(DateiNr, TAB(5), gMatl(CurrentIndex, 1), TAB(23), Format(PipeStrengths(CurrentIndex, 1), ""), TAB(32), gMatl(CurrentIndex, 0), TAB(59), Format(PipeStrengths(CurrentIndex, 0), "") & CarriageReturn)
-        Print(DateiNr, TAB(5), gMatl(CurrentIndex, 2), TAB(23), Format(PipeStrengths(CurrentIndex, 2), ""), TAB(32), gMatl(CurrentIndex, 6), TAB(59), Format(PipeStrengths(CurrentIndex, 6), "") & CarriageReturn)
-        Print(DateiNr, TAB(5), gMatl(CurrentIndex, 3), TAB(23), Format(PipeStrengths(CurrentIndex, 3), ""), TAB(32), gMatl(CurrentIndex, 7), TAB(59), Format(PipeStrengths(CurrentIndex, 7), "") & CarriageReturn)
-        Print(DateiNr, TAB(5), gMatl(CurrentIndex, 4), TAB(23), Format(PipeStrengths(CurrentIndex, 4), ""), TAB(32), gMatl(CurrentIndex, 5), TAB(59), Format(PipeStrengths(CurrentIndex, 5), "") & CarriageReturn)
+        Print(DateiNr, TAB(5), gMatl(CurrentIndex, 1), TAB(23), Format(LayerThicknesses(CurrentIndex, 1), ""), TAB(32), gMatl(CurrentIndex, 0), TAB(59), Format(LayerThicknesses(CurrentIndex, 0), "") & CarriageReturn)
+        Print(DateiNr, TAB(5), gMatl(CurrentIndex, 2), TAB(23), Format(LayerThicknesses(CurrentIndex, 2), ""), TAB(32), gMatl(CurrentIndex, 6), TAB(59), Format(LayerThicknesses(CurrentIndex, 6), "") & CarriageReturn)
+        Print(DateiNr, TAB(5), gMatl(CurrentIndex, 3), TAB(23), Format(LayerThicknesses(CurrentIndex, 3), ""), TAB(32), gMatl(CurrentIndex, 7), TAB(59), Format(LayerThicknesses(CurrentIndex, 7), "") & CarriageReturn)
+        Print(DateiNr, TAB(5), gMatl(CurrentIndex, 4), TAB(23), Format(LayerThicknesses(CurrentIndex, 4), ""), TAB(32), gMatl(CurrentIndex, 5), TAB(59), Format(LayerThicknesses(CurrentIndex, 5), "") & CarriageReturn)
 
         Print(DateiNr, TAB(1), SeparatorShort)
         Print(DateiNr, TAB(1), "Temperaturen: ")
@@ -135,18 +135,18 @@ Module Drucken
         ' used here must be zero or more. Layers 4 and 5 each get their own line with no second
         ' column.
         TxtBode = "    " & gMatl(CurrentIndex, 1) & Space(MaterialPadWidths(CurrentIndex, 1)) & _
-                               Format(PipeStrengths(CurrentIndex, 1), "##0.0") & Space(ColumnPadWidths(29)) & _
-                               gMatl(CurrentIndex, 0) & Space(MaterialPadWidths(CurrentIndex, 0)) & Format(PipeStrengths(CurrentIndex, 0), "##0.0") & NewLine & _
+                               Format(LayerThicknesses(CurrentIndex, 1), "##0.0") & Space(ColumnPadWidths(29)) & _
+                               gMatl(CurrentIndex, 0) & Space(MaterialPadWidths(CurrentIndex, 0)) & Format(LayerThicknesses(CurrentIndex, 0), "##0.0") & NewLine & _
                 "    " & gMatl(CurrentIndex, 2) & Space(MaterialPadWidths(CurrentIndex, 2)) & _
-                               Format(PipeStrengths(CurrentIndex, 2), "##0.0") & Space(ColumnPadWidths(30)) & _
-                               gMatl(CurrentIndex, 6) & Space(MaterialPadWidths(CurrentIndex, 6)) & Format(PipeStrengths(CurrentIndex, 6), "##0.0") & NewLine & _
+                               Format(LayerThicknesses(CurrentIndex, 2), "##0.0") & Space(ColumnPadWidths(30)) & _
+                               gMatl(CurrentIndex, 6) & Space(MaterialPadWidths(CurrentIndex, 6)) & Format(LayerThicknesses(CurrentIndex, 6), "##0.0") & NewLine & _
                 "    " & gMatl(CurrentIndex, 3) & Space(MaterialPadWidths(CurrentIndex, 3)) & _
-                               Format(PipeStrengths(CurrentIndex, 3), "##0.0") & Space(ColumnPadWidths(31)) & _
-                               gMatl(CurrentIndex, 7) & Space(MaterialPadWidths(CurrentIndex, 7)) & Format(PipeStrengths(CurrentIndex, 7), "##0.0") & NewLine & _
+                               Format(LayerThicknesses(CurrentIndex, 3), "##0.0") & Space(ColumnPadWidths(31)) & _
+                               gMatl(CurrentIndex, 7) & Space(MaterialPadWidths(CurrentIndex, 7)) & Format(LayerThicknesses(CurrentIndex, 7), "##0.0") & NewLine & _
                 "    " & gMatl(CurrentIndex, 4) & Space(MaterialPadWidths(CurrentIndex, 4)) & _
-                               Format(PipeStrengths(CurrentIndex, 4), "##0.0") & NewLine & _
+                               Format(LayerThicknesses(CurrentIndex, 4), "##0.0") & NewLine & _
                 "    " & gMatl(CurrentIndex, 5) & Space(MaterialPadWidths(CurrentIndex, 5)) & _
-                               Format(PipeStrengths(CurrentIndex, 5), "##0.0") & NewLine
+                               Format(LayerThicknesses(CurrentIndex, 5), "##0.0") & NewLine
         Dim TxtTempZ As String
         ' In each pipe row, the first value is the spiral figure for CurrentIndex and
         ' CircuitIndex, and the second is the meander figure. ColumnPadWidths(0) to (7) set the

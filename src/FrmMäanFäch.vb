@@ -42,7 +42,7 @@ Partial Public Class FrmMäanFäch
 		gMäanA(CurrentIndex) = gAges
 		' Reset to 0 so the next confirmation meets the gAges < 1 condition again.
 		gAges = 0
-		ExtraIndexY = ExtraIndexY + 1
+		RoomStepCount = RoomStepCount + 1
 	End Sub
 
 	Private Sub btnBreit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnBreit.Click

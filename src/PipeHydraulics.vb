@@ -155,7 +155,7 @@ Module PipeHydraulics
         mDi = PipeOuterDiameter - 2 * PipeWallThickness
         CircuitPipeLength = dRlgAnb + dRlgFb
         ' The mean lengths replace the per-circuit sum only when both conditions hold.
-        If gMäanA(CurrentIndex) > 0.1 And ExtraIndexY < 2 Then
+        If gMäanA(CurrentIndex) > 0.1 And RoomStepCount < 2 Then
             CircuitPipeLength = gRLgMäan(CurrentIndex) + gRlgAnbMäan(CurrentIndex)
         End If
         ' Cross-section in m² times length, times 1000. Example: 12 mm and 100 m give 0.000113 m²

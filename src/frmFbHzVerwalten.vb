@@ -121,8 +121,8 @@ Public Class frmFbHzVerwalten
         FileName = IO.Path.ChangeExtension(OpenFileDialog1.FileName, "")
         Call Lesen()
         ' The next room takes its own build-up, as after Nächster Raum.
-        AltPointIndex = 0
-        ExtraIndexX = 0
+        CeilingLayerCount = 0
+        CeilingTakenOver = 0
         frmFussbodHzDialog.Show()
 
     End Sub

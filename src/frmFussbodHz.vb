@@ -206,12 +206,12 @@ Public Class frmFussbodHz
         ' Rohrabstand Spirale 
         btnFbHz.Visible = False
         btnHydraul.Visible = True
-        ' The meander pipe dialog opens at most on the first two confirmations. ExtraIndexY is
+        ' The meander pipe dialog opens at most on the first two confirmations. RoomStepCount is
         ' reset to 0 in ErgebZeig.
-        If gMäanA(CurrentIndex) > 0 And ExtraIndexY < 2 And txtMäanFL.Text <> "0" Then
+        If gMäanA(CurrentIndex) > 0 And RoomStepCount < 2 And txtMäanFL.Text <> "0" Then
             frmMäanRohrDialog.ShowDialog()
         End If
-        ExtraIndexY = ExtraIndexY + 1
+        RoomStepCount = RoomStepCount + 1
     End Sub
     Private Sub frmFussbodHz_Load(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles MyBase.Load
@@ -318,7 +318,7 @@ Public Class frmFussbodHz
             btnZusamstell.Visible = True
             btnHydraul.Visible = False
         End If
-        ExtraIndexY = ExtraIndexY + 1
+        RoomStepCount = RoomStepCount + 1
         ' The first protocol page is printed before the room result is displayed.
         Seite1Druck()   '    Die erste Seite für das Protokoll drucken
 
@@ -363,7 +363,7 @@ Public Class frmFussbodHz
             Ergebnis = Ergebnis + gErgeb(CurrentIndex) + NewLine + NewLine
             btnHydraul.Visible = False
             txtRichTextBox1.Text = Ergebnis
-            ExtraIndexY = 0
+            RoomStepCount = 0
         End If
     End Sub
     Private Sub mnuExitItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -468,7 +468,7 @@ Public Class frmFussbodHz
         LoopCounts(CurrentIndex) = CircuitIndex
         CircuitIndex = 0
         LayerIndex = 0
-        PointIndex = 0
+        LayerRow = 0
         gSumTlFl = 0
         ' begrenze Indexzahl auf 82
         If CurrentIndex > 82 Then
@@ -492,20 +492,19 @@ Public Class frmFussbodHz
     End Sub
     Private Sub btnDeAufbau_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles btnDeAufbau.Click
-        ' ExtraIndexX ends at 1, marking a room that took over the previous ceiling build-up.
-        ExtraIndexX = 0
-        ExtraIndexX = ExtraIndexX + 1
+        ' Marks a room that takes over the previous ceiling build-up.
+        CeilingTakenOver = 1
         ' Copies the previous room's ceiling data. CurrentIndex is at least 1 here because
         ' btnFertig_Click increments it first.
         gSkpaDe(CurrentIndex) = gSkpaDe(CurrentIndex - 1)
-        For PointIndex = 1 To AltPointIndex
-            gMatl(CurrentIndex, PointIndex) = gMatl(CurrentIndex - 1, PointIndex)
-            PipeStrengths(CurrentIndex, PointIndex) = PipeStrengths(CurrentIndex - 1, PointIndex)
-            MaterialPadWidths(CurrentIndex, PointIndex) = MaterialPadWidths(CurrentIndex - 1, PointIndex)
+        For LayerRow = 1 To CeilingLayerCount
+            gMatl(CurrentIndex, LayerRow) = gMatl(CurrentIndex - 1, LayerRow)
+            LayerThicknesses(CurrentIndex, LayerRow) = LayerThicknesses(CurrentIndex - 1, LayerRow)
+            MaterialPadWidths(CurrentIndex, LayerRow) = MaterialPadWidths(CurrentIndex - 1, LayerRow)
             ' Pad width is 10 minus the formatted length, e.g. 12.5 formats to 4 characters,
             ' leaving 6.
-            ColumnPadWidths(28 + PointIndex) = (10 - Len(Format(PipeStrengths(CurrentIndex - 1, PointIndex), "##0.0"))) ' Strichzahl
-        Next PointIndex
+            ColumnPadWidths(28 + LayerRow) = (10 - Len(Format(LayerThicknesses(CurrentIndex - 1, LayerRow), "##0.0"))) ' Strichzahl
+        Next LayerRow
         frmWärmeDurchgangDialog.Refresh()
         frmWärmeDurchgangDialog.cbDecke.Visible = False
         frmWärmeDurchgangDialog.btnDeAufbau.Visible = False
@@ -525,8 +524,8 @@ Public Class frmFussbodHz
         btnDeAufbau.Visible = False
         btnZusamstell.Visible = False
         txtDwert.Text = ""
-        ' After the For loop PointIndex is AltPointIndex + 1, so it is set back to the last layer.
-        PointIndex = AltPointIndex
+        ' After the For loop LayerRow is CeilingLayerCount + 1, so it is set back to the last layer.
+        LayerRow = CeilingLayerCount
     End Sub
 
     Private Sub btnNächsterRaum_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -549,8 +548,8 @@ Public Class frmFussbodHz
         btnNächsterRaum.Visible = False
         btnDeAufbau.Visible = False
         gSumTlFl = 0
-        AltPointIndex = 0
-        ExtraIndexX = 0
+        CeilingLayerCount = 0
+        CeilingTakenOver = 0
     End Sub
     Sub TextLöschen()
         txtRaumNr.Text = ""

@@ -41,9 +41,9 @@ Public Class frmWärmeDurchgang
         FloorResistances(CurrentIndex) = gSkpa
 
 
-        ' With ExtraIndexX above 0 the ceiling step is skipped and the dialog goes straight to the
+        ' With CeilingTakenOver above 0 the ceiling step is skipped and the dialog goes straight to the
         ' floor covering.
-        If ExtraIndexX > 0 Then
+        If CeilingTakenOver > 0 Then
             cbBelag.Refresh()
             cbBelag.ResetText()
             cbDecke.Refresh()
@@ -58,9 +58,9 @@ Public Class frmWärmeDurchgang
             cbBelag.Visible = True
             cbFussboden.Visible = False
             btnFBAufbau.Visible = False
-            ' Covering rows follow the ceiling rows already recorded. Example: PointIndex 1 after
-            ' the screed plus AltPointIndex 2 gives row 3.
-            PointIndex = PointIndex + AltPointIndex
+            ' Covering rows follow the ceiling rows already recorded. Example: LayerRow 1 after
+            ' the screed plus CeilingLayerCount 2 gives row 3.
+            LayerRow = LayerRow + CeilingLayerCount
         Else
             cbDecke.Visible = True
             cbFussboden.Visible = False
@@ -97,14 +97,14 @@ Public Class frmWärmeDurchgang
                 MaterialIndex = 0
                 cbFussboden.Select(1, 0)
         End Select
-        PointIndex = 0
-        gMatl(CurrentIndex, PointIndex) = MaterialGrid(CurrentIndex, LayerIndex)
+        LayerRow = 0
+        gMatl(CurrentIndex, LayerRow) = MaterialGrid(CurrentIndex, LayerIndex)
         ' Pad width for the material column, for example "Estrich" with 7 characters gives 23 - 7
         ' = 16.
-        MaterialPadWidths(CurrentIndex, PointIndex) = 23 - Len(gMatl(CurrentIndex, PointIndex))
-        PipeStrengths(CurrentIndex, PointIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex)
+        MaterialPadWidths(CurrentIndex, LayerRow) = 23 - Len(gMatl(CurrentIndex, LayerRow))
+        LayerThicknesses(CurrentIndex, LayerRow) = LayerThicknessGrid(CurrentIndex, LayerIndex)
 
-        PointIndex += 1
+        LayerRow += 1
 
         WärmeFb()
 
@@ -114,9 +114,9 @@ Public Class frmWärmeDurchgang
     ''' follows the conductivity slot.
     ''' </summary>
     Private Sub DeAddieren()
-        If ExtraIndexX > 0 Then
-            ' When ExtraIndexX is above 0, rows restart from the position kept in AltPointIndex.
-            PointIndex = AltPointIndex - 1
+        If CeilingTakenOver > 0 Then
+            ' When CeilingTakenOver is above 0, rows restart from the position kept in CeilingLayerCount.
+            LayerRow = CeilingLayerCount - 1
         End If
         Select Case cbDecke.SelectedIndex
             Case 0
@@ -172,17 +172,17 @@ Public Class frmWärmeDurchgang
         End Select
         TextBox1.Text = ""
         btnDeAufbau.Visible = False
-        ' AltPointIndex counts ceiling layers and is raised before the pad width below uses it.
-        AltPointIndex += 1
-        gMatl(CurrentIndex, PointIndex) = MaterialGrid(CurrentIndex, LayerIndex)
-        MaterialPadWidths(CurrentIndex, PointIndex) = 23 - Len(gMatl(CurrentIndex, PointIndex))
-        PipeStrengths(CurrentIndex, PointIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex)
+        ' CeilingLayerCount counts ceiling layers and is raised before the pad width below uses it.
+        CeilingLayerCount += 1
+        gMatl(CurrentIndex, LayerRow) = MaterialGrid(CurrentIndex, LayerIndex)
+        MaterialPadWidths(CurrentIndex, LayerRow) = 23 - Len(gMatl(CurrentIndex, LayerRow))
+        LayerThicknesses(CurrentIndex, LayerRow) = LayerThicknessGrid(CurrentIndex, LayerIndex)
 
         ' Rounds to two decimals, for example 12.345 becomes Int(1234.5 + 0.5) / 100 = 12.35.
-        PipeStrengths(CurrentIndex, PointIndex) = Int(PipeStrengths(CurrentIndex, PointIndex) * 100 + 0.5) / 100
+        LayerThicknesses(CurrentIndex, LayerRow) = Int(LayerThicknesses(CurrentIndex, LayerRow) * 100 + 0.5) / 100
         ' The first ceiling layer uses slot 29. A thickness shown as "12.35" gives 10 - 5 = 5.
-        ColumnPadWidths(28 + AltPointIndex) = 10 - Len(PipeStrengths(CurrentIndex, PointIndex))
-        PointIndex += 1
+        ColumnPadWidths(28 + CeilingLayerCount) = 10 - Len(LayerThicknesses(CurrentIndex, LayerRow))
+        LayerRow += 1
 
         WärmeFb()
 
@@ -278,10 +278,10 @@ Public Class frmWärmeDurchgang
                 cbBelag.Select(1, 0)
         End Select
         TextBox1.Text = ""
-        gMatl(CurrentIndex, PointIndex) = MaterialGrid(CurrentIndex, LayerIndex)
-        MaterialPadWidths(CurrentIndex, PointIndex) = 23 - Len(gMatl(CurrentIndex, PointIndex))
-        PipeStrengths(CurrentIndex, PointIndex) = LayerThicknessGrid(CurrentIndex, LayerIndex)
-        PointIndex += 1
+        gMatl(CurrentIndex, LayerRow) = MaterialGrid(CurrentIndex, LayerIndex)
+        MaterialPadWidths(CurrentIndex, LayerRow) = 23 - Len(gMatl(CurrentIndex, LayerRow))
+        LayerThicknesses(CurrentIndex, LayerRow) = LayerThicknessGrid(CurrentIndex, LayerIndex)
+        LayerRow += 1
         WärmeFb()
     End Sub
     Private Sub btnBelag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBelag.Click
@@ -397,7 +397,7 @@ Public Class frmWärmeDurchgang
     End Sub
     Public Sub Abstand()
         Dim i As Integer
-        For i = 0 To PointIndex
+        For i = 0 To LayerRow
             MaterialPadWidths(CurrentIndex, i) = 23 - Len(gMatl(CurrentIndex, i))
         Next
     End Sub

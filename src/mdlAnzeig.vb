@@ -32,7 +32,7 @@ Module mdlAnzeig
 	Public MaterialPadWidths(85, 10) As Short
 	''' <summary>
 	''' AbstandMäan sets slots 0–8 and AbstandTeilFl sets 9–32. LeerZeich sets 29 up to
-	''' 28+AltPointIndex. Slots 29–31 are shared, so whichever of LeerZeich and AbstandTeilFl ran
+	''' 28+CeilingLayerCount. Slots 29–31 are shared, so whichever of LeerZeich and AbstandTeilFl ran
 	''' last decides the padding in both TextZeig and Text2Zeig.
 	''' </summary>
 	Public ColumnPadWidths(40) As Short
@@ -75,7 +75,7 @@ Module mdlAnzeig
 	Public ResultList(85) As String
 	Public gErgeb1 As String
 	Public gMatl(85, 15) As String
-	Public PipeStrengths(85, 15) As Double
+	Public LayerThicknesses(85, 15) As Double
 	Public gErgebnis As String
 	Public gErgebnis1 As String
 	
@@ -166,19 +166,19 @@ Module mdlAnzeig
 		Ergeb1 = "Raum:" & NewLine & "NR: " & RoomNames(CurrentIndex) & "         Verwendung: " & gRVerw(CurrentIndex) & "     Fläche: " & gRFläch(CurrentIndex) & " m²" & "      D-Wert: " & gDwert(CurrentIndex) & NewLine & SeparatorShort & NewLine & "Fussboden Aufbau" & NewLine & " a)Decke                           b) Fussboden" & NewLine & "    Material        Stärke/Dicke       Material        Stärke/Dicke" & NewLine
 		
 		' The left column prints layer slots 1–3, with 4 and 5 added below. The right column
-		' prints slot 0, then AltPointIndex+1 and AltPointIndex+2, so AltPointIndex+2 must not
+		' prints slot 0, then CeilingLayerCount+1 and CeilingLayerCount+2, so CeilingLayerCount+2 must not
 		' exceed 15.
-		Ergeb2 = "    " & gMatl(CurrentIndex, 1) & Space(MaterialPadWidths(CurrentIndex, 1)) & Format(PipeStrengths(CurrentIndex, 1), "##0.0") & Space(ColumnPadWidths(29)) & gMatl(CurrentIndex, 0) & Space(MaterialPadWidths(CurrentIndex, 0)) & Format(PipeStrengths(CurrentIndex, 0), "##0.0") & NewLine & "    " & gMatl(CurrentIndex, 2) & Space(MaterialPadWidths(CurrentIndex, 2)) & Format(PipeStrengths(CurrentIndex, 2), "##0.0") & Space(ColumnPadWidths(30)) & gMatl(CurrentIndex, AltPointIndex + 1) & Space(MaterialPadWidths(CurrentIndex, AltPointIndex + 1)) & Format(PipeStrengths(CurrentIndex, AltPointIndex + 1), "##0.0") & NewLine & "    " & gMatl(CurrentIndex, 3) & Space(MaterialPadWidths(CurrentIndex, 3)) & Format(PipeStrengths(CurrentIndex, 3), "##0.0") & Space(ColumnPadWidths(31)) & gMatl(CurrentIndex, AltPointIndex + 2) & Space(MaterialPadWidths(CurrentIndex, AltPointIndex + 2)) & Format(PipeStrengths(CurrentIndex, AltPointIndex + 2), "##0.0") & NewLine
+		Ergeb2 = "    " & gMatl(CurrentIndex, 1) & Space(MaterialPadWidths(CurrentIndex, 1)) & Format(LayerThicknesses(CurrentIndex, 1), "##0.0") & Space(ColumnPadWidths(29)) & gMatl(CurrentIndex, 0) & Space(MaterialPadWidths(CurrentIndex, 0)) & Format(LayerThicknesses(CurrentIndex, 0), "##0.0") & NewLine & "    " & gMatl(CurrentIndex, 2) & Space(MaterialPadWidths(CurrentIndex, 2)) & Format(LayerThicknesses(CurrentIndex, 2), "##0.0") & Space(ColumnPadWidths(30)) & gMatl(CurrentIndex, CeilingLayerCount + 1) & Space(MaterialPadWidths(CurrentIndex, CeilingLayerCount + 1)) & Format(LayerThicknesses(CurrentIndex, CeilingLayerCount + 1), "##0.0") & NewLine & "    " & gMatl(CurrentIndex, 3) & Space(MaterialPadWidths(CurrentIndex, 3)) & Format(LayerThicknesses(CurrentIndex, 3), "##0.0") & Space(ColumnPadWidths(31)) & gMatl(CurrentIndex, CeilingLayerCount + 2) & Space(MaterialPadWidths(CurrentIndex, CeilingLayerCount + 2)) & Format(LayerThicknesses(CurrentIndex, CeilingLayerCount + 2), "##0.0") & NewLine
 		
 		' Anzeigschluss falls mehr als 4 Materialien ausgewählt sind, diese SChichtdicke = Null setzen
 		Call Anzeigschluss()
-		erg1 = "    " & gMatl(CurrentIndex, 4) & Space(MaterialPadWidths(CurrentIndex, 4)) & Format(PipeStrengths(CurrentIndex, 4), "##0.0") & NewLine
+		erg1 = "    " & gMatl(CurrentIndex, 4) & Space(MaterialPadWidths(CurrentIndex, 4)) & Format(LayerThicknesses(CurrentIndex, 4), "##0.0") & NewLine
 		Ergeb2 = Ergeb2 & erg1
 		' The second call matters. Once slot 4 has been set to "", no string compares below "", so
 		' this pass skips to the test on slot 5. Two calls therefore let both trailing slots be
 		' cleared.
 		Call Anzeigschluss()
-		erg2 = "    " & gMatl(CurrentIndex, 5) & Space(MaterialPadWidths(CurrentIndex, 5)) & Format(PipeStrengths(CurrentIndex, 5), "##0.0") & NewLine
+		erg2 = "    " & gMatl(CurrentIndex, 5) & Space(MaterialPadWidths(CurrentIndex, 5)) & Format(LayerThicknesses(CurrentIndex, 5), "##0.0") & NewLine
 		Ergeb2 = Ergeb2 & erg2
 		
 		Call TextZeig3()
@@ -235,17 +235,17 @@ Module mdlAnzeig
 		' unset entry.
 		MaterialPadWidths(CurrentIndex, 0) = 23 - MaterialGrid(CurrentIndex, LayerIndex).Length
 		
-		For j = 1 To AltPointIndex
+		For j = 1 To CeilingLayerCount
 			
 			gMatl(CurrentIndex, j) = gMatl(CurrentIndex, j)
-			' Every name in slots 1..AltPointIndex must be assigned, because .Length on an unset
+			' Every name in slots 1..CeilingLayerCount must be assigned, because .Length on an unset
 			' slot throws. A name longer than 23 characters gives a negative width, and Space then
 			' throws when the report is built.
 			MaterialPadWidths(CurrentIndex, j) = 23 - gMatl(CurrentIndex, j).Length
-			PipeStrengths(CurrentIndex, j) = PipeStrengths(CurrentIndex, j)
-			' 28 + j must stay within 40, so AltPointIndex may be at most 12. Example: a thickness
+			LayerThicknesses(CurrentIndex, j) = LayerThicknesses(CurrentIndex, j)
+			' 28 + j must stay within 40, so CeilingLayerCount may be at most 12. Example: a thickness
 			' of 12.5 formats as "12.5", giving 10 - 4 = 6 spaces.
-			ColumnPadWidths(28 + j) = 10 - Format(PipeStrengths(CurrentIndex, j), "##0.0").Length
+			ColumnPadWidths(28 + j) = 10 - Format(LayerThicknesses(CurrentIndex, j), "##0.0").Length
 		Next 
 	End Sub
 	
@@ -299,12 +299,12 @@ Module mdlAnzeig
 	''' </summary>
 	Public Sub Anzeigschluss()
 		' wenn weniger als 6 Anzeigen ist es der Text der Restlichen Materialien
-		If gMatl(CurrentIndex, AltPointIndex) < gMatl(CurrentIndex, 4) Then
+		If gMatl(CurrentIndex, CeilingLayerCount) < gMatl(CurrentIndex, 4) Then
 			gMatl(CurrentIndex, 4) = ""
-			PipeStrengths(CurrentIndex, 4) = 0
-		ElseIf gMatl(CurrentIndex, AltPointIndex) < gMatl(CurrentIndex, 5) Then 
+			LayerThicknesses(CurrentIndex, 4) = 0
+		ElseIf gMatl(CurrentIndex, CeilingLayerCount) < gMatl(CurrentIndex, 5) Then 
 			gMatl(CurrentIndex, 5) = ""
-			PipeStrengths(CurrentIndex, 5) = 0
+			LayerThicknesses(CurrentIndex, 5) = 0
 		End If
 	End Sub
 	

@@ -26,11 +26,11 @@ Module mdlFBHzBerechnung
   Public PipeTypeIndex As Integer 'pointer fuer Rohrmaterial(Preliste) und Rauhtiefe
   Public LoopIndex As Integer 'pointer fuer Unterteilung Teilflaechen Durchschnittstemp
   Public CircuitIndex As Integer 'pointer fuer Rohrlaenge Fboden Maeander
-  Public PointIndex As Integer 'pointer fuer Unterteilung Teilflaechen bis 9 die prinzipielle Teilung
-  Public AltPointIndex As Integer 'pointer fuer Unterteilung Teilflaechen bis 9 die einzelnen Teilungen
+  Public LayerRow As Integer 'pointer fuer Unterteilung Teilflaechen bis 9 die prinzipielle Teilung
+  Public CeilingLayerCount As Integer 'pointer fuer Unterteilung Teilflaechen bis 9 die einzelnen Teilungen
   Public MaterialIndex As Integer 'pointer fuer Fussbodenmaterial
-  Public ExtraIndexX As Integer 'pointer fuer Ausdruck nach Comza
-  Public ExtraIndexY As Integer 'pointer fuer Ausdruck nach Comza
+  Public CeilingTakenOver As Integer 'pointer fuer Ausdruck nach Comza
+  Public RoomStepCount As Integer 'pointer fuer Ausdruck nach Comza
   Public gRaumFl As Double
   Public gdAussen As Integer
   Dim mdFb As Double

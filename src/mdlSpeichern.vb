@@ -15,11 +15,11 @@ Module mdlSpeichern
 			CurrentIndex = 0
 		End If
 		
-		' Capture the counts first because the loops below reuse CurrentIndex, PointIndex and
+		' Capture the counts first because the loops below reuse CurrentIndex, LayerRow and
 		' CircuitIndex as loop variables; they are set back at the end.
 		SaveSolarmax = CurrentIndex
 		SavePersomax = CircuitIndex
-		iSaveSolarkk = PointIndex
+		iSaveSolarkk = LayerRow
 		
 		FileName = FileName & "ada"
 		
@@ -36,8 +36,8 @@ Module mdlSpeichern
 		
 		Write(DateiNr, RoomIndex)
 		
-		Write(DateiNr, ExtraIndexX)
-		Write(DateiNr, ExtraIndexY)
+		Write(DateiNr, CeilingTakenOver)
+		Write(DateiNr, RoomStepCount)
 		
 		Write(DateiNr, gdAussen)
 		Write(DateiNr, gdVorl)
@@ -57,7 +57,7 @@ Module mdlSpeichern
 			
 			Write(DateiNr, iSaveSolarkk)
 			
-			Write(DateiNr, AltPointIndex)
+			Write(DateiNr, CeilingLayerCount)
 			
 			Write(DateiNr, LayerIndex)
 			Write(DateiNr, RoomNames(CurrentIndex))
@@ -116,13 +116,13 @@ Module mdlSpeichern
 			
 			Write(DateiNr, gRInhMäan(CurrentIndex))
 			
-			For PointIndex = 0 To iSaveSolarkk
+			For LayerRow = 0 To iSaveSolarkk
 				
-				Write(DateiNr, gMatl(CurrentIndex, PointIndex))
+				Write(DateiNr, gMatl(CurrentIndex, LayerRow))
 				
-				Write(DateiNr, PipeStrengths(CurrentIndex, PointIndex))
+				Write(DateiNr, LayerThicknesses(CurrentIndex, LayerRow))
 				
-			Next PointIndex
+			Next LayerRow
 			
 			For CircuitIndex = 1 To SavePersomax
 				
@@ -143,7 +143,7 @@ Module mdlSpeichern
 			Next CircuitIndex
 			
 		Next CurrentIndex
-		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : PointIndex = iSaveSolarkk
+		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : LayerRow = iSaveSolarkk
 		
 		FileClose(DateiNr)
 
@@ -167,8 +167,8 @@ Module mdlSpeichern
 		SaveSolarmax = CurrentIndex
 		Input(DateiNr, LoopIndex)
 		Input(DateiNr, RoomIndex)
-		Input(DateiNr, ExtraIndexX)
-		Input(DateiNr, ExtraIndexY)
+		Input(DateiNr, CeilingTakenOver)
+		Input(DateiNr, RoomStepCount)
 		Input(DateiNr, gdAussen)
 		Input(DateiNr, gdVorl)
 		Input(DateiNr, gdRueckl)
@@ -179,12 +179,12 @@ Module mdlSpeichern
 		Input(DateiNr, PipeTypeNames(PipeTypeIndex))
 		For CurrentIndex = 0 To SaveSolarmax
 			Input(DateiNr, CircuitIndex)
-			Input(DateiNr, PointIndex)
+			Input(DateiNr, LayerRow)
 			If CurrentIndex = 0 Then
 				SavePersomax = CircuitIndex
-				iSaveSolarkk = PointIndex
+				iSaveSolarkk = LayerRow
 			End If
-			Input(DateiNr, AltPointIndex)
+			Input(DateiNr, CeilingLayerCount)
 			Input(DateiNr, LayerIndex)
 			Input(DateiNr, RoomNames(CurrentIndex))
 			Input(DateiNr, gRVerw(CurrentIndex))
@@ -214,10 +214,10 @@ Module mdlSpeichern
 			Input(DateiNr, gRLgMäan(CurrentIndex))
 			Input(DateiNr, gRlgAnbMäan(CurrentIndex))
 			Input(DateiNr, gRInhMäan(CurrentIndex))
-			For PointIndex = 0 To iSaveSolarkk
-				Input(DateiNr, gMatl(CurrentIndex, PointIndex))
-				Input(DateiNr, PipeStrengths(CurrentIndex, PointIndex))
-			Next PointIndex
+			For LayerRow = 0 To iSaveSolarkk
+				Input(DateiNr, gMatl(CurrentIndex, LayerRow))
+				Input(DateiNr, LayerThicknesses(CurrentIndex, LayerRow))
+			Next LayerRow
 			For CircuitIndex = 1 To SavePersomax
 				Input(DateiNr, gTeilFl(CurrentIndex, CircuitIndex))
 				Input(DateiNr, gSumZetha(CurrentIndex, CircuitIndex))
@@ -228,7 +228,7 @@ Module mdlSpeichern
 				Input(DateiNr, WaterContentTable(CurrentIndex, CircuitIndex))
 			Next CircuitIndex
 		Next CurrentIndex
-		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : PointIndex = iSaveSolarkk
+		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : LayerRow = iSaveSolarkk
 		FileClose(DateiNr)
 	End Sub
 	

@@ -47,12 +47,12 @@ Public Class ReportTests
     Sub SavedDataAreReadBack()
         TwoRooms()
         gdAussen = -12 : gdVorl = 55 : PipeTypeIndex = 3 : PipeTypeNames(3) = "BP/PP-Rohr"
-        PointIndex = 1 : gMatl(0, 0) = "Estrich" : gMatl(1, 1) = "Beton" : PipeStrengths(1, 1) = 160
+        LayerRow = 1 : gMatl(0, 0) = "Estrich" : gMatl(1, 1) = "Beton" : LayerThicknesses(1, 1) = 160
         CircuitIndex = 2 : gTeilFl(0, 1) = 6.5D : ResistanceTable(1, 2) = 40.5
         FileName = IO.Path.ChangeExtension("bericht.txt", "")
         Schreiben()
         Assert.True(IO.File.Exists("bericht.ada"))
-        Assert.Equal({1, 2, 1}, {CurrentIndex, CircuitIndex, PointIndex})
+        Assert.Equal({1, 2, 1}, {CurrentIndex, CircuitIndex, LayerRow})
         ' The second room records the circuit and layer counts that were written for it.
         Dim fields = IO.File.ReadAllText("bericht.ada").Split(","c).ToList()
         Dim room2 = fields.IndexOf("""2""")
@@ -60,7 +60,7 @@ Public Class ReportTests
         ClearModules()
         FileName = IO.Path.ChangeExtension("bericht.txt", "")
         Lesen()
-        Assert.Equal({1, 2, 1}, {CurrentIndex, CircuitIndex, PointIndex})
+        Assert.Equal({1, 2, 1}, {CurrentIndex, CircuitIndex, LayerRow})
         Assert.Equal(-12, gdAussen)
         Assert.Equal(55.0, gdVorl)
         Assert.Equal("BP/PP-Rohr", PipeTypeNames(3))
@@ -68,7 +68,7 @@ Public Class ReportTests
         Assert.Equal(15.0, gRFläch(1))
         Assert.Equal(60.0, PartialLengthTable(1, 0))
         Assert.Equal("Estrich", gMatl(0, 0))
-        Assert.Equal(160.0, PipeStrengths(1, 1))
+        Assert.Equal(160.0, LayerThicknesses(1, 1))
         Assert.Equal(6.5D, gTeilFl(0, 1))
         Assert.Equal(40.5, ResistanceTable(1, 2))
     End Sub
