@@ -36,12 +36,12 @@ Module Drucken
         ' TAB(12). If that column lies left of the current print position, TAB moves the output to
         ' the next line.
         CustomerFieldWidth = Len(Persodat(3))
-        SiteFieldWidth = Len(Persodat(5))
-        PostcodeFieldWidth = Len(Persodat(6))
-        CityFieldWidth = Len(Persodat(8))
-        ContractorFieldWidth = Len(Persodat(10))
-        ReferenceFieldWidth = Len(Persodat(11))
-        PhoneFieldWidth = Len(Persodat(13))
+        StreetFieldWidth = Len(Persodat(5))
+        HouseNumberFieldWidth = Len(Persodat(6))
+        PostcodeFieldWidth = Len(Persodat(8))
+        SiteStreetFieldWidth = Len(Persodat(10))
+        SiteHouseNumberFieldWidth = Len(Persodat(11))
+        SitePostcodeFieldWidth = Len(Persodat(13))
 
         DateiNr = FreeFile()
 
@@ -56,11 +56,11 @@ Module Drucken
         Print(DateiNr, SeparatorLong & CarriageReturn)
         Print(DateiNr, TAB(1), "Projekt Nr.: ", TAB(16), Persodat(0), TAB(25), "bearbeitet von: ", TAB(41), Persodat(1), TAB(58), "Datum:", TAB(65), Persodat(2) & CarriageReturn)
         Print(DateiNr, TAB(1), "für: ", TAB(16), Persodat(3), TAB(gd + CustomerFieldWidth), Persodat(4))
-        Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(gd + SiteFieldWidth), Persodat(6), TAB(gd + SiteFieldWidth + PostcodeFieldWidth), Persodat(8), TAB(gd + SiteFieldWidth + PostcodeFieldWidth + CityFieldWidth), _
+        Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(gd + StreetFieldWidth), Persodat(6), TAB(gd + StreetFieldWidth + HouseNumberFieldWidth), Persodat(8), TAB(gd + StreetFieldWidth + HouseNumberFieldWidth + PostcodeFieldWidth), _
                                                                                                           Persodat(7))
         Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(9) & CarriageReturn)
-        Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(gd + ContractorFieldWidth), Persodat(11), TAB(gd + ContractorFieldWidth + ReferenceFieldWidth), Persodat(13), _
-                                          TAB(gd + PhoneFieldWidth + ReferenceFieldWidth + ContractorFieldWidth), Persodat(12))
+        Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(gd + SiteStreetFieldWidth), Persodat(11), TAB(gd + SiteStreetFieldWidth + SiteHouseNumberFieldWidth), Persodat(13), _
+                                          TAB(gd + SitePostcodeFieldWidth + SiteHouseNumberFieldWidth + SiteStreetFieldWidth), Persodat(12))
         Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(14))
         Print(DateiNr, TAB(1), SeparatorLong & CarriageReturn)
 

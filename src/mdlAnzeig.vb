@@ -49,17 +49,17 @@ Module mdlAnzeig
 	
 	Public CustomerFieldWidth As Short
 	
-	Public SiteFieldWidth As Short
-	
-	Public CityFieldWidth As Short
-	
-	Public ContractorFieldWidth As Short
-	
-	Public PhoneFieldWidth As Short
+	Public StreetFieldWidth As Short
 	
 	Public PostcodeFieldWidth As Short
 	
-	Public ReferenceFieldWidth As Short
+	Public SiteStreetFieldWidth As Short
+	
+	Public SitePostcodeFieldWidth As Short
+	
+	Public HouseNumberFieldWidth As Short
+	
+	Public SiteHouseNumberFieldWidth As Short
 	
 	Public SpareFieldWidth8 As Short
 	
@@ -111,12 +111,12 @@ Module mdlAnzeig
 		SeparatorShort = "--------------------------------------------------------------------"
 		
 		CustomerFieldWidth = Len(Persodat(3))
-		SiteFieldWidth = Len(Persodat(5))
-		PostcodeFieldWidth = Len(Persodat(6))
-		CityFieldWidth = Len(Persodat(8))
-		ContractorFieldWidth = Len(Persodat(10))
-		ReferenceFieldWidth = Len(Persodat(11))
-		PhoneFieldWidth = Len(Persodat(13))
+		StreetFieldWidth = Len(Persodat(5))
+		HouseNumberFieldWidth = Len(Persodat(6))
+		PostcodeFieldWidth = Len(Persodat(8))
+		SiteStreetFieldWidth = Len(Persodat(10))
+		SiteHouseNumberFieldWidth = Len(Persodat(11))
+		SitePostcodeFieldWidth = Len(Persodat(13))
 		
 		' Datei1 anlegen
 		
@@ -133,9 +133,9 @@ Module mdlAnzeig
 		' fields. If such a column lies left of the current position, Print moves to it on the
 		' next line.
 		Print(DateiNr, TAB(1), "für: ", TAB(16), Persodat(3), TAB(w + CustomerFieldWidth), Persodat(4))
-		Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(w + SiteFieldWidth), Persodat(6), TAB(w + SiteFieldWidth + PostcodeFieldWidth), Persodat(8), TAB(w + SiteFieldWidth + PostcodeFieldWidth + CityFieldWidth), Persodat(7))
+		Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(w + StreetFieldWidth), Persodat(6), TAB(w + StreetFieldWidth + HouseNumberFieldWidth), Persodat(8), TAB(w + StreetFieldWidth + HouseNumberFieldWidth + PostcodeFieldWidth), Persodat(7))
 		Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(9) & CarriageReturn)
-		Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(w + ContractorFieldWidth), Persodat(11), TAB(w + ContractorFieldWidth + ReferenceFieldWidth), Persodat(13), TAB(w + PhoneFieldWidth + ReferenceFieldWidth + ContractorFieldWidth), Persodat(12))
+		Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(w + SiteStreetFieldWidth), Persodat(11), TAB(w + SiteStreetFieldWidth + SiteHouseNumberFieldWidth), Persodat(13), TAB(w + SitePostcodeFieldWidth + SiteHouseNumberFieldWidth + SiteStreetFieldWidth), Persodat(12))
 		Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(14))
 		Print(DateiNr, TAB(1), SeparatorLong & CarriageReturn)
 		
