@@ -67,7 +67,7 @@ Module Drucken
         Print(DateiNr, ReportTitle & CarriageReturn)
         Print(DateiNr, TAB(1), SeparatorShort)
         Print(DateiNr, TAB(1), "Raum:" & CarriageReturn)
-        Print(DateiNr, TAB(1), "Nr: ", RoomNames(CurrentIndex), TAB(15), "Verwendung: ", gRVerw(CurrentIndex), TAB(40), "Fläche: ", gRFläch(CurrentIndex), " m²" & CarriageReturn)
+        Print(DateiNr, TAB(1), "Nr: ", RoomNumbers(CurrentIndex), TAB(15), "Verwendung: ", gRVerw(CurrentIndex), TAB(40), "Fläche: ", gRFläch(CurrentIndex), " m²" & CarriageReturn)
         Print(DateiNr, TAB(1), SeparatorShort & CarriageReturn)
         Print(DateiNr, TAB(1), "Fussbodenaufbau" & CarriageReturn)
 
@@ -125,7 +125,7 @@ Module Drucken
         ' NewLine is set again here so the text breaks lines even when SeiteDruck has not run.
         NewLine = vbCrLf
         Dim TxtRaum As String
-        TxtRaum = "Raum:" & NewLine & "Nr: " & RoomNames(CurrentIndex) & "         Verwendung: " & gRVerw(CurrentIndex) & "     Fläche: " & CStr(gRFläch(CurrentIndex)) & " m² " & _
+        TxtRaum = "Raum:" & NewLine & "Nr: " & RoomNumbers(CurrentIndex) & "         Verwendung: " & gRVerw(CurrentIndex) & "     Fläche: " & CStr(gRFläch(CurrentIndex)) & " m² " & _
                                         NewLine & SeparatorShort & NewLine & "Fussboden Aufbau" & NewLine & " a)Decke" & _
                                                                  "                           b) Fussboden" & NewLine & _
                                                                  "    Material        Stärke/Dicke" & _

@@ -94,7 +94,7 @@ Public Class frmFussbodHz
         btnFbHz.Visible = True
         btnGebäude.Visible = False
         ' Shows the next running number after the last stored loop.
-        txtLfNr.Text = LoopNumbers(CurrentIndex) + 1
+        txtLfNr.Text = RunningNumbers(CurrentIndex) + 1
     End Sub
     ''' <summary>
     ''' Int drops the fraction, e.g. 152.8 shows as 152.
@@ -109,7 +109,7 @@ Public Class frmFussbodHz
         SplitDialogCount = 0
         '   Raumnummer 
         If IsNumeric(txtRaumNr.Text) And txtRaumNr.Text <> "" And Val(txtRaumNr.Text) > 0.9 And Val(txtRaumNr.Text) < 555.1 Then
-            RoomNames(CurrentIndex) = txtRaumNr.Text
+            RoomNumbers(CurrentIndex) = txtRaumNr.Text
         Else
             MsgBox("Nur Zahlen zwischen 001 und 555 eingeben", MsgBoxStyle.Information, "Eingabeberichtigung")
             txtRaumNr.Focus()
@@ -331,7 +331,7 @@ Public Class frmFussbodHz
     ''' </summary>
     Sub ErgebnisZeig()
         '   Bildschirmanzeigen eines Raumes
-        If SpareCounterII < 1 Then
+        If SplitMode < 1 Then
             LeerZeich()     '         Leerzeichen erzeugen
             AbstandMäan()   '         Mäander-Abstand
             mdlAnzeig.TextZeig()      '         TextZeigen
@@ -348,7 +348,7 @@ Public Class frmFussbodHz
                 btnFlächen.Visible = False
                 LoopCounts(CurrentIndex) = CircuitIndex
                 CircuitIndex = 0
-                SpareCounterII = 0
+                SplitMode = 0
                 SplitDialogCount = 0
                 ErgebZeig()
 

@@ -7,7 +7,7 @@ Public Class frmTeilFl
     Private Sub btnJa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnJa.Click
         ' ErgebnisZeig takes the split path from now on; each part is entered with + and
         ' computed with >.
-        SpareCounterII = 1
+        SplitMode = 1
         With frmFussbodHzDialog
             .Label18.Text = "Teilflächen eingeben (m²)"
             .Label18.Visible = True

@@ -7,7 +7,7 @@ Module mdlAnzeig
 	Public SpareCounterJ3 As Integer
 	Public SpareCounterZe As Integer
 	Public PrintCounterA As Integer
-	Public SpareCounterII As Integer
+	Public SplitMode As Integer
 	Public SplitDialogCount As Integer
 	
 	Public ReportSubtitle As String
@@ -163,7 +163,7 @@ Module mdlAnzeig
 		NewLine = vbNewLine ' bei .NET
 		
 		' Überleitung
-		Ergeb1 = "Raum:" & NewLine & "NR: " & RoomNames(CurrentIndex) & "         Verwendung: " & gRVerw(CurrentIndex) & "     Fläche: " & gRFläch(CurrentIndex) & " m²" & "      D-Wert: " & gDwert(CurrentIndex) & NewLine & SeparatorShort & NewLine & "Fussboden Aufbau" & NewLine & " a)Decke                           b) Fussboden" & NewLine & "    Material        Stärke/Dicke       Material        Stärke/Dicke" & NewLine
+		Ergeb1 = "Raum:" & NewLine & "NR: " & RoomNumbers(CurrentIndex) & "         Verwendung: " & gRVerw(CurrentIndex) & "     Fläche: " & gRFläch(CurrentIndex) & " m²" & "      D-Wert: " & gDwert(CurrentIndex) & NewLine & SeparatorShort & NewLine & "Fussboden Aufbau" & NewLine & " a)Decke                           b) Fussboden" & NewLine & "    Material        Stärke/Dicke       Material        Stärke/Dicke" & NewLine
 		
 		' The left column prints layer slots 1–3, with 4 and 5 added below. The right column
 		' prints slot 0, then CeilingLayerCount+1 and CeilingLayerCount+2, so CeilingLayerCount+2 must not

@@ -55,9 +55,9 @@ Module mdlFBHzBerechnung
   Dim mBMäan As Double
   Dim mEta1 As Double
 
-  Public LoopNumbers(85) As Integer
+  Public RunningNumbers(85) As Integer
   Public RoomNumber As Integer = 1
-  Public RoomNames(85) As String
+  Public RoomNumbers(85) As String
   Public gRVerw(85) As String
   Public IndoorTemperatures(85) As Double      'Innentemperaturen
   Public UnderfloorTemperatures(85) As Double     'Untertemperaturen

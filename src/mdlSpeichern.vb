@@ -60,7 +60,7 @@ Module mdlSpeichern
 			Write(DateiNr, CeilingLayerCount)
 			
 			Write(DateiNr, LayerIndex)
-			Write(DateiNr, RoomNames(CurrentIndex))
+			Write(DateiNr, RoomNumbers(CurrentIndex))
 			
 			Write(DateiNr, gRVerw(CurrentIndex))
 			Write(DateiNr, gRFläch(CurrentIndex))
@@ -186,7 +186,7 @@ Module mdlSpeichern
 			End If
 			Input(DateiNr, CeilingLayerCount)
 			Input(DateiNr, LayerIndex)
-			Input(DateiNr, RoomNames(CurrentIndex))
+			Input(DateiNr, RoomNumbers(CurrentIndex))
 			Input(DateiNr, gRVerw(CurrentIndex))
 			Input(DateiNr, gRFläch(CurrentIndex))
 			Input(DateiNr, gDwert(CurrentIndex))

@@ -12,7 +12,7 @@ Public Class ReportTests
     ''' <summary>Two rooms of one area each, as btnHydraul_Click leaves them.</summary>
     Private Sub TwoRooms()
         For i = 0 To 1
-            RoomNames(i) = CStr(i + 1) : gRVerw(i) = "Wohnen" : gRFläch(i) = 10 + 5 * i
+            RoomNumbers(i) = CStr(i + 1) : gRVerw(i) = "Wohnen" : gRFläch(i) = 10 + 5 * i
             mdlFBHzBerechnung.TotalHeatingArea(i) = 8 + 4 * i
             PartialLengthTable(i, 0) = 50 + 10 * i : ConnectionLengthTable(i, 0) = 5 : WaterContentTable(i, 0) = 6
             ValveConnectionTable(i, 0, 0) = 1
@@ -64,7 +64,7 @@ Public Class ReportTests
         Assert.Equal(-12, gdAussen)
         Assert.Equal(55.0, gdVorl)
         Assert.Equal("BP/PP-Rohr", PipeTypeNames(3))
-        Assert.Equal({"1", "2"}, {RoomNames(0), RoomNames(1)})
+        Assert.Equal({"1", "2"}, {RoomNumbers(0), RoomNumbers(1)})
         Assert.Equal(15.0, gRFläch(1))
         Assert.Equal(60.0, PartialLengthTable(1, 0))
         Assert.Equal("Estrich", gMatl(0, 0))
@@ -79,7 +79,7 @@ Public Class ReportTests
         FileName = IO.Path.ChangeExtension("fehlt.txt", "")
         Lesen()
         Assert.Equal(1, CurrentIndex)
-        Assert.Equal("2", RoomNames(1))
+        Assert.Equal("2", RoomNumbers(1))
     End Sub
 
     <Fact>
