@@ -9,11 +9,6 @@ Module Drucken
     ''' </summary>
     Public Sub SeiteDruck()
 
-        Dim gd As Short
-        ' gd is a Short that starts at 0, so every TAB(gd + ...) position equals the plain sum of
-        ' the widths.
-        gd = gd
-
         NewLine = vbCrLf
         CarriageReturn = Chr(13)
         DateiNr = FreeFile()
@@ -55,12 +50,12 @@ Module Drucken
         Print(DateiNr, TAB(0), TAB(0), ReportSubtitle & CarriageReturn)
         Print(DateiNr, SeparatorLong & CarriageReturn)
         Print(DateiNr, TAB(1), "Projekt Nr.: ", TAB(16), Persodat(0), TAB(25), "bearbeitet von: ", TAB(41), Persodat(1), TAB(58), "Datum:", TAB(65), Persodat(2) & CarriageReturn)
-        Print(DateiNr, TAB(1), "für: ", TAB(16), Persodat(3), TAB(gd + CustomerFieldWidth), Persodat(4))
-        Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(gd + StreetFieldWidth), Persodat(6), TAB(gd + StreetFieldWidth + HouseNumberFieldWidth), Persodat(8), TAB(gd + StreetFieldWidth + HouseNumberFieldWidth + PostcodeFieldWidth), _
+        Print(DateiNr, TAB(1), "für: ", TAB(16), Persodat(3), TAB(CustomerFieldWidth), Persodat(4))
+        Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(StreetFieldWidth), Persodat(6), TAB(StreetFieldWidth + HouseNumberFieldWidth), Persodat(8), TAB(StreetFieldWidth + HouseNumberFieldWidth + PostcodeFieldWidth), _
                                                                                                           Persodat(7))
         Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(9) & CarriageReturn)
-        Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(gd + SiteStreetFieldWidth), Persodat(11), TAB(gd + SiteStreetFieldWidth + SiteHouseNumberFieldWidth), Persodat(13), _
-                                          TAB(gd + SitePostcodeFieldWidth + SiteHouseNumberFieldWidth + SiteStreetFieldWidth), Persodat(12))
+        Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(SiteStreetFieldWidth), Persodat(11), TAB(SiteStreetFieldWidth + SiteHouseNumberFieldWidth), Persodat(13), _
+                                          TAB(SitePostcodeFieldWidth + SiteHouseNumberFieldWidth + SiteStreetFieldWidth), Persodat(12))
         Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(14))
         Print(DateiNr, TAB(1), SeparatorLong & CarriageReturn)
 

@@ -75,8 +75,7 @@ Module PipeHydraulics
 
         ' The difference is taken as the inner diameter in mm. It is stored in metres because the
         ' velocity and Reynolds formulas below use metres.
-        Dim dTmp1 As Double = PipeOuterDiameter - 2 * PipeWallThickness
-        mDi = dTmp1 / 1000
+        mDi = (PipeOuterDiameter - 2 * PipeWallThickness) / 1000
         mRzeta = gRZetha(CurrentIndex)
         mKr(1) = 0.007
         mKr(2) = 0.0015
@@ -84,10 +83,9 @@ Module PipeHydraulics
         ' 0.00035367765 equals 4/(π·3600), so this is 4·V/(π·d²) with a per-hour volume turned
         ' into per-second. Example: gVolum 0.1 and mDi 0.012 give about 0.246.
         FlowVelocity = 0.00035367765 * gVolum / mDi ^ 2
-        Dim dwQ As Double = FlowVelocity
         mRzeta = gSumZetha(CurrentIndex, CircuitIndex) * mRo * FlowVelocity ^ 2 / 200
         gRZetha(CurrentIndex) = mRzeta
-        ReynoldsNumber = mDi * dwQ / mVI
+        ReynoldsNumber = mDi * FlowVelocity / mVI
         ' Below 2320 the flow is treated as laminar (λ = 64/Re). A zero volume gives Re = 0 and λ
         ' = +Infinity, with no exception.
         If ReynoldsNumber < 2320 Then
@@ -124,8 +122,7 @@ Module PipeHydraulics
         ' again each time.
         BendCount += gBogMäan
         ' Each bend counts ζ = 0.3.
-        Dim x As Double = BendCount * 0.3
-        ZetaSum += x
+        ZetaSum += BendCount * 0.3
         gSumZetha(CurrentIndex, CircuitIndex) = ZetaSum
         ' A zero total is stored as 0.01 so that it is never exactly zero.
         If gSumZetha(CurrentIndex, CircuitIndex) = 0 Then
@@ -147,7 +144,6 @@ Module PipeHydraulics
         WaterContent = 0
         Dim dRlgAnb As Single
         Dim dRlgFb As Single
-        dRlgAnb = ConnectionLengthTable(CurrentIndex, CircuitIndex)
         dRlgAnb = gRlgAnbd
         dRlgFb = PartialLengthTable(CurrentIndex, CircuitIndex)
         gRlMäan = gRLgMäan(CurrentIndex)
@@ -190,7 +186,7 @@ Module PipeHydraulics
 
     Public Sub TeilFlächen()
         ' Division is in Double, so a zero divisor yields Infinity or NaN instead of an exception.
-        PartialLengthTable(CurrentIndex, CircuitIndex) = CDbl(gTeilFl(CurrentIndex, CircuitIndex)) / FloorPipeSpacings(CurrentIndex) * 1000
+        PartialLengthTable(CurrentIndex, CircuitIndex) = gTeilFl(CurrentIndex, CircuitIndex) / FloorPipeSpacings(CurrentIndex) * 1000
         PartialFlowTable(CurrentIndex, CircuitIndex) = FloorCeilingHeatOutput(CurrentIndex) / DiameterTable(CurrentIndex, DiameterIndex) * gTeilFl(CurrentIndex, CircuitIndex)
         gVolumen(CurrentIndex, CircuitIndex) = PartialFlowTable(CurrentIndex, CircuitIndex) / 9.304 / 1000
     End Sub

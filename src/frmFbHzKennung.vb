@@ -2,7 +2,6 @@ Public Class frmFbHzKennung
 
     Public Shared Sub Main()
         ' Hauptformular
-        Dim mainForm As frmFbHzKennung = New frmFbHzKennung()
         Application.Run(New frmFbHzKennung())
 
     End Sub 'Main

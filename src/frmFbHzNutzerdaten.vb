@@ -20,7 +20,6 @@ Public Class frmFbHzNutzerdaten
     <STAThread()> _
     Shared Sub Main()
         'Setzt den Haupteinstiegspunkt der Anwendung
-        Dim frm As New frmFbHzNutzerdaten()
         Application.Run(New frmFbHzNutzerdaten)
     End Sub
 

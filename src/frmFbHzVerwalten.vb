@@ -15,7 +15,6 @@ Public Class frmFbHzVerwalten
     ''' </summary>
     <STAThread()> _
     Public Shared Sub Main()
-        Dim startForm As New frmFbHzVerwalten
         Application.Run(New frmFbHzVerwalten)
 
     End Sub
@@ -43,8 +42,6 @@ Public Class frmFbHzVerwalten
             Exit Sub
         End If
 
-        Dim dimxxx As Date
-        dimxxx = Now
         If IsDate((txtDatum.Text)) = True And txtDatum.Text <> "" Then
             Persodat(2) = txtDatum.Text
         ElseIf txtDatum.Text = "" Then

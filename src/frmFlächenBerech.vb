@@ -41,7 +41,7 @@ Public Class frmFlächenBerech
             Raumberechnung()
         End If
         frmFlächenBerechDialog.Close()
-        frmFussbodHzDialog.txtRaumFläche.Text = Format(CDbl(gAges), "##0.00#")
+        frmFussbodHzDialog.txtRaumFläche.Text = Format(gAges, "##0.00#")
         ' Store the total before resetting gAges, so the next room starts from zero.
         gRFläch(CurrentIndex) = gAges
         gAges = 0.0

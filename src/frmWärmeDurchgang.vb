@@ -384,7 +384,6 @@ Public Class frmWärmeDurchgang
         PipeSpacing = 0
     End Sub
     Public Sub MäaSteuerung()
-        Dim RLänge As Double
         Mäander()
         Iterat()
         frmFussbodHzDialog.txtRaMäan.Text = Int(PipeSpacing + 0.5)
@@ -392,7 +391,6 @@ Public Class frmWärmeDurchgang
         gRaMäan(CurrentIndex) = PipeSpacing
         ' Area over length times 1000, for example 10 / 100 * 1000 = 100.
         gRLgMäan(CurrentIndex) = gMäanA(CurrentIndex) / gRaMäan(CurrentIndex) * 1000
-        RLänge = gRLgMäan(CurrentIndex)
         PipeSpacing = 0
     End Sub
     Public Sub Abstand()

@@ -48,7 +48,7 @@ Module mdlAdditionen
 			CurrentLoopCount = LoopCounts(i)
 			' Rooms whose first partial area exceeds 0.1 are split circuits, and their circuits
 			' start at index 1.
-			If CDbl(FBHzg1.mdlFBHzBerechnung.gTeilFl(i, 1)) > 0.1 Then
+			If FBHzg1.mdlFBHzBerechnung.gTeilFl(i, 1) > 0.1 Then
 				For ii = 1 To CurrentLoopCount
 					gSumRohr1 = gSumRohr1 + FBHzg1.PipeHydraulics.PartialLengthTable(i, ii)
 					gWasserinh1 = gWasserinh1 + FBHzg1.PipeHydraulics.WaterContentTable(i, ii)

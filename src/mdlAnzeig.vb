@@ -90,8 +90,6 @@ Module mdlAnzeig
 	''' it must run before them.
 	''' </summary>
 	Public Sub Seite1Druck()
-		Dim w As Short
-		
 		NewLine = vbNewLine
 		' Print appends no line end. Only this bare Chr(13) breaks lines in the file, and a Print
 		' call without it continues on the same line.
@@ -129,13 +127,12 @@ Module mdlAnzeig
 		Print(DateiNr, TAB(0), TAB(0), ReportSubtitle & CarriageReturn)
 		Print(DateiNr, SeparatorLong & CarriageReturn)
 		Print(DateiNr, TAB(1), "Projekt Nr.: ", TAB(16), Persodat(0), TAB(25), "bearbeitet von: ", TAB(41), Persodat(1), TAB(58), "Datum:", TAB(63), Persodat(2) & CarriageReturn)
-		' w is never assigned and stays 0, so these columns are just the summed lengths of earlier
-		' fields. If such a column lies left of the current position, Print moves to it on the
-		' next line.
-		Print(DateiNr, TAB(1), "für: ", TAB(16), Persodat(3), TAB(w + CustomerFieldWidth), Persodat(4))
-		Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(w + StreetFieldWidth), Persodat(6), TAB(w + StreetFieldWidth + HouseNumberFieldWidth), Persodat(8), TAB(w + StreetFieldWidth + HouseNumberFieldWidth + PostcodeFieldWidth), Persodat(7))
+		' These columns are just the summed lengths of earlier fields. If such a column lies left of
+		' the current position, Print moves to it on the next line.
+		Print(DateiNr, TAB(1), "für: ", TAB(16), Persodat(3), TAB(CustomerFieldWidth), Persodat(4))
+		Print(DateiNr, TAB(1), "in: ", TAB(16), Persodat(5), TAB(StreetFieldWidth), Persodat(6), TAB(StreetFieldWidth + HouseNumberFieldWidth), Persodat(8), TAB(StreetFieldWidth + HouseNumberFieldWidth + PostcodeFieldWidth), Persodat(7))
 		Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(9) & CarriageReturn)
-		Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(w + SiteStreetFieldWidth), Persodat(11), TAB(w + SiteStreetFieldWidth + SiteHouseNumberFieldWidth), Persodat(13), TAB(w + SitePostcodeFieldWidth + SiteHouseNumberFieldWidth + SiteStreetFieldWidth), Persodat(12))
+		Print(DateiNr, TAB(1), "B.V.: ", TAB(16), Persodat(10), TAB(SiteStreetFieldWidth), Persodat(11), TAB(SiteStreetFieldWidth + SiteHouseNumberFieldWidth), Persodat(13), TAB(SitePostcodeFieldWidth + SiteHouseNumberFieldWidth + SiteStreetFieldWidth), Persodat(12))
 		Print(DateiNr, TAB(1), "Telefon: ", TAB(16), Persodat(14))
 		Print(DateiNr, TAB(1), SeparatorLong & CarriageReturn)
 		
@@ -236,13 +233,10 @@ Module mdlAnzeig
 		MaterialPadWidths(CurrentIndex, 0) = 23 - MaterialGrid(CurrentIndex, LayerIndex).Length
 		
 		For j = 1 To CeilingLayerCount
-			
-			gMatl(CurrentIndex, j) = gMatl(CurrentIndex, j)
 			' Every name in slots 1..CeilingLayerCount must be assigned, because .Length on an unset
 			' slot throws. A name longer than 23 characters gives a negative width, and Space then
 			' throws when the report is built.
 			MaterialPadWidths(CurrentIndex, j) = 23 - gMatl(CurrentIndex, j).Length
-			LayerThicknesses(CurrentIndex, j) = LayerThicknesses(CurrentIndex, j)
 			' 28 + j must stay within 40, so CeilingLayerCount may be at most 12. Example: a thickness
 			' of 12.5 formats as "12.5", giving 10 - 4 = 6 spaces.
 			ColumnPadWidths(28 + j) = 10 - Format(LayerThicknesses(CurrentIndex, j), "##0.0").Length

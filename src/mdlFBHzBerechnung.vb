@@ -108,8 +108,6 @@ Module mdlFBHzBerechnung
   ''' to 25.1 and above.
   ''' </summary>
   Public Sub FbTemp()
-    Dim mdIn As Double
-    mdIn = IndoorTemperatures(CurrentIndex)
     If IndoorTemperatures(CurrentIndex) <= 15.1 Then
       mdFb = 27
     ElseIf IndoorTemperatures(CurrentIndex) <= 22.1 Then
@@ -122,14 +120,11 @@ Module mdlFBHzBerechnung
   End Sub
 
   Public Sub Raumberechnung()
-    Dim RaumFl, Länge, Breite As Decimal
-    Länge = gLänge
-    Breite = gBreite
+    Dim RaumFl As Decimal
     ' Decimal keeps the product exact, e.g. 4.5 * 3.2 = 14.4. gAges is a running total and is
     ' never reset here.
-    RaumFl = Länge * Breite
+    RaumFl = gLänge * gBreite
     gAges = gAges + CDbl(RaumFl)
-    Länge = 0 : Breite = 0
   End Sub
   Public Sub WärmeFb()
     Dim Stärke1 As Double
@@ -181,11 +176,9 @@ Module mdlFBHzBerechnung
   ''' mdI 20, gdAussen -12, resistance 0.5 gives 20 - 0.5 / 7.7 * 32 = 17.92.
   ''' </summary>
   Public Sub WandTemp()
-    Dim  dAuss As Double
     WallResistance = gDwert(CurrentIndex)
-    dAuss = gdAussen
     mdI = IndoorTemperatures(CurrentIndex)
-    mdWa = mdI - WallResistance / UpwardSurfaceCoefficient * (mdI - dAuss)
+    mdWa = mdI - WallResistance / UpwardSurfaceCoefficient * (mdI - gdAussen)
     gdWand(CurrentIndex) = mdWa
   End Sub
   ''' <summary>
@@ -193,11 +186,7 @@ Module mdlFBHzBerechnung
   ''' m_m, which Iterat, Mäander, Vorlauf and ergebn read.
   ''' </summary>
   Public Sub FbHzberech()
-    Dim Ai As Double
     Dim Ad As Double
-    Dim aTmp As Double
-    Dim KeFb As Double
-    Dim KeDe As Double
     FbTemp() 'sub Fussbodentemperatur aus Raumtemp ermittelt
     gdFbTemp(CurrentIndex) = mdFb
     mdU = UnderfloorTemperatures(CurrentIndex)
@@ -207,7 +196,6 @@ Module mdlFBHzBerechnung
     Else
       Ad = DownwardSurfaceCoefficient
     End If
-    Ai = UpwardSurfaceCoefficient
     ' Divides by mdFb - mdWa, so equal floor and wall temperatures give NaN.
     mWüStr = Sig * ((mdFb + 273) ^ 4 - (mdWa + 273) ^ 4) / (10 ^ 8 * (mdFb - mdWa))
     ' For mdFb 29 and mdI 20: 9 ^ 0.25 * 3.25 = 5.63. A floor cooler than the room gives NaN from
@@ -218,16 +206,9 @@ Module mdlFBHzBerechnung
     ' A zero flow entry for PipeTypeIndex makes mSrohr Infinity. The same mSrohr is added to both
     ' the floor and the ceiling path.
     mSrohr = PipeWallThickness * 2 * Pi / (PipeConductivities(PipeTypeIndex) * 1000)
-    Dim kpaAd As Double
-    Dim msrohr2 As Double
-    aTmp = (1 / Ai) + FloorResistances(CurrentIndex) + gSkpaBel(CurrentIndex) + mSrohr
-    kpaAd = (1 / Ad) + gSkpaDe(CurrentIndex) + mSrohr
-    msrohr2 = mSrohr
     mKFb = 1 / ((1 / maFb) + FloorResistances(CurrentIndex) + gSkpaBel(CurrentIndex) + mSrohr)
     mKDe = 1 / (1 / Ad + gSkpaDe(CurrentIndex) + mSrohr)
     'hier kann auch vereinfachte Gleichung von Functional genommen werden
-    KeFb = (mKFb + mKDe) * 202.64
-    KeDe = LayerConductivity(1) * (PipeOuterDiameter - 2 * PipeWallThickness)
     ' PipeOuterDiameter must exceed 2 * PipeWallThickness: equal gives Infinity, smaller gives NaN.
     ' Iterat and Mäander divide by m_m.
     m_m = System.Math.Sqrt(202.64 * (mKFb + mKDe) / (LayerConductivity(1) * (PipeOuterDiameter - 2 * PipeWallThickness)))
@@ -267,7 +248,6 @@ Module mdlFBHzBerechnung
       Naehr = Naeh - (ta / tg)
       Abw = Math.Abs(Naehr - Naeh)
       Naeh = Naehr
-      Abw = Math.Abs(Abw)
     Loop Until Abw < 0.005 Or Double.IsNaN(Abw)
     ' PipeSpacing is 2 * x * 1000 / m_m, with x the last Newton value.
     PipeSpacing = (2 * Naehr * 1000) / m_m
@@ -286,7 +266,7 @@ Module mdlFBHzBerechnung
         StrRa = Val(Mid$(StrRa, 1, 1)) & "50"
       End If
     End If
-    PipeSpacing = CDbl(Val(StrRa))
+    PipeSpacing = Val(StrRa)
   End Sub
   Public Sub Umwand10()  'Abrundung Rohrabstand auf volle 10 cm
 
@@ -298,7 +278,7 @@ Module mdlFBHzBerechnung
     StrRa = PipeSpacing
     Leg = StrRa.Length
     If Val(Mid$(PipeSpacing, Leg, 1)) <> 0 Then Mid(StrRa, Leg, 1) = "0"
-    PipeSpacing = CDbl(Val(StrRa))
+    PipeSpacing = Val(StrRa)
   End Sub
   ''' <summary>
   ''' Needs FbHzberech and Mäander for this room first. It divides by gMäanA, gRaMäan and
@@ -322,7 +302,7 @@ Module mdlFBHzBerechnung
     If RgAFlch > gRFläch(CurrentIndex) Then RgAFlch = gRFläch(CurrentIndex)
     ' Half-up rounding to hundredths: 12.346 gives 1235, stored as 12.35.
     RgAFlch = Int(RgAFlch * 100 + 0.5)
-    gHzFläche(CurrentIndex) = Val(CStr(RgAFlch)) / 100
+    gHzFläche(CurrentIndex) = RgAFlch / 100
     gRgFläch(CurrentIndex) = gHzFläche(CurrentIndex)
     FloorHeatOutput(CurrentIndex) = gRgFläch(CurrentIndex) * FloorHeatFlux
     CeilingHeatOutput(CurrentIndex) = gRgFläch(CurrentIndex) * mKDe * (IndoorTemperatures(CurrentIndex) - UnderfloorTemperatures(CurrentIndex))
@@ -350,15 +330,12 @@ Module mdlFBHzBerechnung
     Dim QAMäan As Double
     Dim mLäng As Double
     Dim xAMäan As Double
-    Dim QMäan As Double
-    QMäan = gQMäan(CurrentIndex)
     mLäng = CDbl(gLänge)
     mb = CDbl(gBreite)
     xAMäan = 2 / mEta / m_m
     QAMäan = xAMäan * (mLäng + 0.64 * (mb + xAMäan))
     QAMäan = Int(QAMäan * 100 + 0.5) / 100
     mQAMäan = QAMäan * FloorHeatFlux
-    QMäan = QMäan + mQAMäan
     mQAMäan = Int(mQAMäan * 100 + 0.5) / 100
   End Sub
   ''' <summary>
@@ -371,12 +348,10 @@ Module mdlFBHzBerechnung
     Dim txTest As Double
     Dim S3 As Double
     Dim Kad As Double
-    Dim KFb As Double
     RH = GivenPipeSpacing * m_m / 2 / 1000
     S3 = e ^ (2 * RH)
     txTest = (S3 - 1) / (S3 + 1) / RH
     Kad = 1 / (1 + mKFb / mKDe)
-    KFb = mKFb / (mKFb + mKDe)
     HF = IndoorTemperatures(CurrentIndex) + ((gdFbTemp(CurrentIndex) - IndoorTemperatures(CurrentIndex)) * maFb / mKFb / txTest + Kad * (IndoorTemperatures(CurrentIndex) - UnderfloorTemperatures(CurrentIndex)) * (1 / txTest) - 1)
     gdVorl = HF + 4
     gdVorl = Int(gdVorl)
