@@ -25,7 +25,7 @@
     Friend WithEvents cbArmatur As System.Windows.Forms.ComboBox
     Friend WithEvents btnHydrauMäan As System.Windows.Forms.Button
     Friend WithEvents cbHeim As System.Windows.Forms.ComboBox
-    Friend WithEvents NmgComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents cbNMG As System.Windows.Forms.ComboBox
     Friend WithEvents txtAnbindm As System.Windows.Forms.TextBox
     Friend WithEvents txtBog As System.Windows.Forms.TextBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
@@ -44,7 +44,7 @@
         Me.txtAnbindm = New System.Windows.Forms.TextBox
         Me.cbArmatur = New System.Windows.Forms.ComboBox
         Me.cbHeim = New System.Windows.Forms.ComboBox
-        Me.NmgComboBox = New System.Windows.Forms.ComboBox
+        Me.cbNMG = New System.Windows.Forms.ComboBox
         Me.Label3 = New System.Windows.Forms.Label
         Me.txtVent = New System.Windows.Forms.TextBox
         Me.txtVerschr = New System.Windows.Forms.TextBox
@@ -106,14 +106,14 @@
         Me.cbHeim.Text = "            Heimeier"
         Me.cbHeim.Visible = False
         '
-        'NmgComboBox
+        'cbNMG
         '
-        Me.NmgComboBox.Location = New System.Drawing.Point(176, 160)
-        Me.NmgComboBox.Name = "NmgComboBox"
-        Me.NmgComboBox.Size = New System.Drawing.Size(152, 21)
-        Me.NmgComboBox.TabIndex = 7
-        Me.NmgComboBox.Text = "              NMG"
-        Me.NmgComboBox.Visible = False
+        Me.cbNMG.Location = New System.Drawing.Point(176, 160)
+        Me.cbNMG.Name = "cbNMG"
+        Me.cbNMG.Size = New System.Drawing.Size(152, 21)
+        Me.cbNMG.TabIndex = 7
+        Me.cbNMG.Text = "              NMG"
+        Me.cbNMG.Visible = False
         '
         'Label3
         '
@@ -220,7 +220,7 @@
         Me.Controls.Add(Me.txtVent)
         Me.Controls.Add(Me.txtAnbindm)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.NmgComboBox)
+        Me.Controls.Add(Me.cbNMG)
         Me.Controls.Add(Me.cbHeim)
         Me.Controls.Add(Me.cbArmatur)
         Me.Controls.Add(Me.Label2)

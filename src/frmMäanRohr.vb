@@ -74,10 +74,10 @@ Public Class frmMäanRohr
         cbHeim.Items.Add("Ventil DN 10")
         cbHeim.Items.Add("Verschraubung DN 15")
         cbHeim.Items.Add("Verschraubung DN 10")
-        NmgComboBox.Items.Add("Ventil DN 15")
-        NmgComboBox.Items.Add("Ventil DN 10")
-        NmgComboBox.Items.Add("Verschraubung DN 15")
-        NmgComboBox.Items.Add("Verschraubung DN 10")
+        cbNMG.Items.Add("Ventil DN 15")
+        cbNMG.Items.Add("Ventil DN 10")
+        cbNMG.Items.Add("Verschraubung DN 15")
+        cbNMG.Items.Add("Verschraubung DN 10")
     End Sub
 
     Private Sub cbArmatur_SelectedIndexChanged(ByVal sender As Object, _
@@ -90,7 +90,7 @@ Public Class frmMäanRohr
                 cbHeim.Visible = True
             Case 1
                 cbArmatur.Text = "NMG"
-                NmgComboBox.Visible = True
+                cbNMG.Visible = True
         End Select
         cbArmatur.Refresh()
         cbArmatur.ResetText()
@@ -133,36 +133,36 @@ Public Class frmMäanRohr
     End Sub
 
     Private Sub cbNMG_SelectedIndexChanged _
-    (ByVal sender As Object, ByVal e As System.EventArgs) Handles NmgComboBox.SelectedIndexChanged
+    (ByVal sender As Object, ByVal e As System.EventArgs) Handles cbNMG.SelectedIndexChanged
         ' Same column layout as the Heimeier list; only the ValveFactor values differ.
-        Select Case NmgComboBox.SelectedIndex
+        Select Case cbNMG.SelectedIndex
             Case 0
-                NmgComboBox.Text = "Ventil DN 15"
+                cbNMG.Text = "Ventil DN 15"
                 txtVent.Text = "15"
                 ValveFactor = 1.7
                 DiameterTable(CurrentIndex, 0) = 15.75
                 DiameterIndex = 0
             Case 1
-                NmgComboBox.Text = "Ventil DN 10"
+                cbNMG.Text = "Ventil DN 10"
                 txtVent.Text = "10"
                 ValveFactor = 1.3
                 DiameterTable(CurrentIndex, 1) = 12.5
                 DiameterIndex = 1
             Case 2
-                NmgComboBox.Text = "Verschraubung DN 15"
+                cbNMG.Text = "Verschraubung DN 15"
                 txtVerschr.Text = "15"
                 ValveFactor = 1.45
                 DiameterTable(CurrentIndex, 2) = 15.75
                 DiameterIndex = 2
             Case 3
-                NmgComboBox.Text = "Verschraubung DN 10"
+                cbNMG.Text = "Verschraubung DN 10"
                 txtVerschr.Text = "10"
                 ValveFactor = 1.4
                 DiameterTable(CurrentIndex, 3) = 12.5
                 DiameterIndex = 3
         End Select
-        NmgComboBox.Refresh()
-        NmgComboBox.ResetText()
+        cbNMG.Refresh()
+        cbNMG.ResetText()
     End Sub
 
     ''' <summary>
