@@ -472,11 +472,11 @@ Public Class frmFussbodHz
         gSumTlFl = 0
         ' begrenze Indexzahl auf 82
         If CurrentIndex > 82 Then
-            SecondaryIndex = 84 - CurrentIndex
-            MsgBox("Sie können noch " & SecondaryIndex & " Räume berechnen")
+            RoomsLeft = 84 - CurrentIndex
+            MsgBox("Sie können noch " & RoomsLeft & " Räume berechnen")
         Else
-            If SecondaryIndex = 84 Then
-                MsgBox("Der " & SecondaryIndex & ". Raum! Speichern Sie danach" & Chr(13) & Chr(10) & _
+            If RoomsLeft = 84 Then
+                MsgBox("Der " & RoomsLeft & ". Raum! Speichern Sie danach" & Chr(13) & Chr(10) & _
                 "Ihre Arbeit das Programm wird dann beendet")
                 Me.Close()
                 End

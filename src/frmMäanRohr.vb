@@ -5,7 +5,7 @@ Public Class frmMäanRohr
     ''' the current loop, then runs Mäander. A failed check exits before anything is recorded, with
     ''' focus on the field to correct.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As Object, _
+    Private Sub btnHydrauMäan_Click(ByVal sender As Object, _
             ByVal e As System.EventArgs) Handles btnHydrauMäan.Click
 
         'Felddatentest

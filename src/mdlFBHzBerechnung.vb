@@ -99,7 +99,7 @@ Module mdlFBHzBerechnung
   Public gBogMäan As Integer
   Public MeanderPitch As Double
   Public gSumTlFl As Double		'Summe der Teilflaechen
-  Public SecondaryIndex As Integer					'Counter fuer Teilflaechen (TlFl
+  Public RoomsLeft As Integer					'Counter fuer Teilflaechen (TlFl
   Public FloorHeatFlux As Double					'Waermeabgabe pro qm Hzbodenflaeche in W
   Public mQAMäan As Double		    'WWaermeabgabe Mäanderrohr, soweit im Raum
 

@@ -62,7 +62,7 @@ Public Class RoomTests
     Private Sub MeanderPipe(d As Form)
         Pick(frmMäanRohrDialog.cbHeim, 0)
         frmMäanRohrDialog.txtAnbindm.Text = "3" : frmMäanRohrDialog.txtBog.Text = "2"
-        Click(d, "Button1_Click")
+        Click(d, "btnHydrauMäan_Click")
     End Sub
 
     Private Sub Split(d As Form)
@@ -108,10 +108,10 @@ Public Class RoomTests
              Sub(d)
                  Pick(frmMäanRohrDialog.cbHeim, 0) : Pick(frmMäanRohrDialog.cbHeim, 3)
                  frmMäanRohrDialog.txtAnbindm.Text = "3" : frmMäanRohrDialog.txtBog.Text = "30"
-                 Answer(Sub() Click(d, "Button1_Click"))
+                 Answer(Sub() Click(d, "btnHydrauMäan_Click"))
                  Assert.Equal({"Nur Zahlen zwischen 1 und 25 eingeben"}, Messages)
                  frmMäanRohrDialog.txtBog.Text = "2"
-                 Click(d, "Button1_Click")
+                 Click(d, "btnHydrauMäan_Click")
              End Sub)
         Assert.Equal({1, 1}, {Valve15MeanderCount, Valve10MeanderCount})
         Assert.Equal({15, 10}, {gAnschlMäan(0), gAnschl1Mäan(0)})
