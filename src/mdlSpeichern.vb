@@ -5,9 +5,9 @@ Module mdlSpeichern
 	Public FileName As String
 	
 	Public Sub Schreiben()
-		Dim iSaveSolarkk As Integer
-		Dim SaveSolarmax As Integer
-		Dim SavePersomax As Integer
+		Dim SavedLayerRow As Integer
+		Dim SavedCurrentIndex As Integer
+		Dim SavedCircuitIndex As Integer
 		
 		' An empty room list is saved as one room, so the room loop below always runs at least
 		' once.
@@ -17,9 +17,9 @@ Module mdlSpeichern
 		
 		' Capture the counts first because the loops below reuse CurrentIndex, LayerRow and
 		' CircuitIndex as loop variables; they are set back at the end.
-		SaveSolarmax = CurrentIndex
-		SavePersomax = CircuitIndex
-		iSaveSolarkk = LayerRow
+		SavedCurrentIndex = CurrentIndex
+		SavedCircuitIndex = CircuitIndex
+		SavedLayerRow = LayerRow
 		
 		FileName = FileName & "ada"
 		
@@ -50,12 +50,12 @@ Module mdlSpeichern
 		' PipeTypeIndex must be a valid index into PipeTypeNames.
 		Write(DateiNr, PipeTypeNames(PipeTypeIndex))
 		
-		For CurrentIndex = 0 To SaveSolarmax
+		For CurrentIndex = 0 To SavedCurrentIndex
 			
 			' The counts the loops below write for every room, not the loop variables.
-			Write(DateiNr, SavePersomax)
+			Write(DateiNr, SavedCircuitIndex)
 			
-			Write(DateiNr, iSaveSolarkk)
+			Write(DateiNr, SavedLayerRow)
 			
 			Write(DateiNr, CeilingLayerCount)
 			
@@ -116,7 +116,7 @@ Module mdlSpeichern
 			
 			Write(DateiNr, gRInhMäan(CurrentIndex))
 			
-			For LayerRow = 0 To iSaveSolarkk
+			For LayerRow = 0 To SavedLayerRow
 				
 				Write(DateiNr, gMatl(CurrentIndex, LayerRow))
 				
@@ -124,7 +124,7 @@ Module mdlSpeichern
 				
 			Next LayerRow
 			
-			For CircuitIndex = 1 To SavePersomax
+			For CircuitIndex = 1 To SavedCircuitIndex
 				
 				Write(DateiNr, gTeilFl(CurrentIndex, CircuitIndex))
 				
@@ -143,7 +143,7 @@ Module mdlSpeichern
 			Next CircuitIndex
 			
 		Next CurrentIndex
-		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : LayerRow = iSaveSolarkk
+		CurrentIndex = SavedCurrentIndex : CircuitIndex = SavedCircuitIndex : LayerRow = SavedLayerRow
 		
 		FileClose(DateiNr)
 
@@ -154,9 +154,9 @@ Module mdlSpeichern
 	''' room 0 as the loop bounds. A missing data file leaves the data as they are.
 	''' </summary>
 	Public Sub Lesen()
-		Dim iSaveSolarkk As Integer
-		Dim SaveSolarmax As Integer
-		Dim SavePersomax As Integer
+		Dim SavedLayerRow As Integer
+		Dim SavedCurrentIndex As Integer
+		Dim SavedCircuitIndex As Integer
 		FileName = FileName & "ada"
 		If Not IO.File.Exists(FileName) Then
 			Exit Sub
@@ -164,7 +164,7 @@ Module mdlSpeichern
 		DateiNr = FreeFile
 		FileOpen(DateiNr, FileName, OpenMode.Input)
 		Input(DateiNr, CurrentIndex)
-		SaveSolarmax = CurrentIndex
+		SavedCurrentIndex = CurrentIndex
 		Input(DateiNr, LoopIndex)
 		Input(DateiNr, RoomIndex)
 		Input(DateiNr, CeilingTakenOver)
@@ -177,12 +177,12 @@ Module mdlSpeichern
 		Input(DateiNr, PipeWallThickness)
 		Input(DateiNr, PipeTypeIndex)
 		Input(DateiNr, PipeTypeNames(PipeTypeIndex))
-		For CurrentIndex = 0 To SaveSolarmax
+		For CurrentIndex = 0 To SavedCurrentIndex
 			Input(DateiNr, CircuitIndex)
 			Input(DateiNr, LayerRow)
 			If CurrentIndex = 0 Then
-				SavePersomax = CircuitIndex
-				iSaveSolarkk = LayerRow
+				SavedCircuitIndex = CircuitIndex
+				SavedLayerRow = LayerRow
 			End If
 			Input(DateiNr, CeilingLayerCount)
 			Input(DateiNr, LayerIndex)
@@ -214,11 +214,11 @@ Module mdlSpeichern
 			Input(DateiNr, gRLgMäan(CurrentIndex))
 			Input(DateiNr, gRlgAnbMäan(CurrentIndex))
 			Input(DateiNr, gRInhMäan(CurrentIndex))
-			For LayerRow = 0 To iSaveSolarkk
+			For LayerRow = 0 To SavedLayerRow
 				Input(DateiNr, gMatl(CurrentIndex, LayerRow))
 				Input(DateiNr, LayerThicknesses(CurrentIndex, LayerRow))
 			Next LayerRow
-			For CircuitIndex = 1 To SavePersomax
+			For CircuitIndex = 1 To SavedCircuitIndex
 				Input(DateiNr, gTeilFl(CurrentIndex, CircuitIndex))
 				Input(DateiNr, gSumZetha(CurrentIndex, CircuitIndex))
 				Input(DateiNr, gVolumen(CurrentIndex, CircuitIndex))
@@ -228,7 +228,7 @@ Module mdlSpeichern
 				Input(DateiNr, WaterContentTable(CurrentIndex, CircuitIndex))
 			Next CircuitIndex
 		Next CurrentIndex
-		CurrentIndex = SaveSolarmax : CircuitIndex = SavePersomax : LayerRow = iSaveSolarkk
+		CurrentIndex = SavedCurrentIndex : CircuitIndex = SavedCircuitIndex : LayerRow = SavedLayerRow
 		FileClose(DateiNr)
 	End Sub
 	
