@@ -35,8 +35,8 @@ Module mdlFBHzBerechnung
   Public gdAussen As Integer
   Dim mdFb As Double
   Dim mdWa As Double
-  Public WallResistance As Double 'verlorene Waermemenge pro Quad.-Meter
-  Public AltWallResistance As Double
+  Public WallDValue As Double 'verlorene Waermemenge pro Quad.-Meter
+  Public AltWallDValue As Double
   Dim mWüStr As Double 'in W pro Quadratmeter
   Dim mWüFbKonv As Double 'in W pro Quadratmeter
   Dim mKFb As Double
@@ -173,12 +173,12 @@ Module mdlFBHzBerechnung
   End Sub
   ''' <summary>
   ''' Needs DWert for this room first. It also sets mdI, which FbHzberech and Iterat read. Example:
-  ''' mdI 20, gdAussen -12, resistance 0.5 gives 20 - 0.5 / 7.7 * 32 = 17.92.
+  ''' mdI 20, gdAussen -12, D-value 0.5 gives 20 - 0.5 / 7.7 * 32 = 17.92.
   ''' </summary>
   Public Sub WandTemp()
-    WallResistance = gDwert(CurrentIndex)
+    WallDValue = gDwert(CurrentIndex)
     mdI = IndoorTemperatures(CurrentIndex)
-    mdWa = mdI - WallResistance / UpwardSurfaceCoefficient * (mdI - gdAussen)
+    mdWa = mdI - WallDValue / UpwardSurfaceCoefficient * (mdI - gdAussen)
     gdWand(CurrentIndex) = mdWa
   End Sub
   ''' <summary>
